@@ -1,0 +1,6 @@
+''' <summary>
+''' MDI parent; add menu Click handlers here with Handles clauses.
+''' </summary>
+Public Class Form1
+
+End Class

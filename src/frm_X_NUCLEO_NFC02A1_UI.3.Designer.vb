@@ -1,0 +1,62 @@
+Partial Class frm_X_NUCLEO_NFC02A1_UI
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtCONFIGwriteAddress As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtCONFIGwriteData As System.Windows.Forms.TextBox
+    Friend WithEvents CCFileIndex As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CCFileData As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CCfileLabel As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents cboRAMwriteBytesNumber As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents butDisplayWriteRAM As System.Windows.Forms.Button
+    Friend WithEvents butRAMread As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtRAMaddressLow As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtRAMaddressHigh As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Public WithEvents panWriteData As System.Windows.Forms.Panel
+    Friend WithEvents lblAutoFill As System.Windows.Forms.Label
+    Friend WithEvents mskFillPage As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents butCancelWrite As System.Windows.Forms.Button
+    Friend WithEvents butLaunchWrite As System.Windows.Forms.Button
+    Friend WithEvents PWData_11 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_15 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_14 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_13 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_12 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_10 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_9 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_8 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_7 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_6 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_5 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_4 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_3 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWData_0 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents cboEEPROMwriteBytesNumber As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtEEPROMwriteAddressLow As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtEEPROMwriteAddressHigh As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents butREGISTERSread As System.Windows.Forms.Button
+    Friend WithEvents butREGISTERSreadAll As System.Windows.Forms.Button
+    Friend WithEvents butRAMreadAll As System.Windows.Forms.Button
+    Friend WithEvents butEEPROMreadAll As System.Windows.Forms.Button
+    Friend WithEvents tabPasswordManagement As System.Windows.Forms.TabPage
+    Friend WithEvents cboWriteEEPROMStepping As System.Windows.Forms.ComboBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtREGISTERSreadAddressLow As System.Windows.Forms.TextBox
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TabOTP As System.Windows.Forms.TabPage
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents butOTPreadAll As System.Windows.Forms.Button
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class frm_X_NUCLEO_NFC04A1_UI
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents butDisplayWriteDynamicREGISTER As System.Windows.Forms.Button
+    Friend WithEvents butDynamicREGISTERSread As System.Windows.Forms.Button
+    Friend WithEvents panRFINFOS As System.Windows.Forms.Panel
+    Friend WithEvents butStaticREGISTERSRFinfosReadAll As System.Windows.Forms.Button
+    Public WithEvents panWriteDataEEPROM As System.Windows.Forms.Panel
+    Friend WithEvents lblAutoFillEEPROM As System.Windows.Forms.Label
+    Friend WithEvents mskFillEEPROM As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents butCancelWriteEEPROM As System.Windows.Forms.Button
+    Friend WithEvents butWriteEEPROM As System.Windows.Forms.Button
+    Friend WithEvents PWDataEEPROM_11 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_15 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_14 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_13 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_12 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_10 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_9 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_8 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_7 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_6 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_5 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_4 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_3 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PWDataEEPROM_0 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lstReadEEPROMView As System.Windows.Forms.ListBox
+    Friend WithEvents panEEPROM As System.Windows.Forms.Panel
+    Friend WithEvents cboEEPROMwriteBytesNumber As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtEEPROMwriteAddressLow As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtEEPROMwriteAddressHigh As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtEEPROMreadAddressLow As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtEEPROMreadAddressHigh As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents butEEPROMreadAll As System.Windows.Forms.Button
+    Friend WithEvents butDisplayWriteEEPROM As System.Windows.Forms.Button
+    Friend WithEvents butEEPROMread As System.Windows.Forms.Button
+    Friend WithEvents panFTM As System.Windows.Forms.Panel
+    Friend WithEvents butFTMlengthread As System.Windows.Forms.Button
+    Friend WithEvents butDisplayWriteFTM As System.Windows.Forms.Button
+    Friend WithEvents butFTMread As System.Windows.Forms.Button
+    Friend WithEvents butReadDynamicRegister_MB_CTRL As System.Windows.Forms.Button
+    Friend WithEvents gridDynamicRegister_MB_CTRL As System.Windows.Forms.DataGridView
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtFTMaddressLow As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+End Class
