@@ -310,6 +310,7 @@ Partial Class frm_X_NUCLEO_CONNECTION
         Me.Panel1.Controls.Add(Me.pictXNUCLEONFC01A1)
         Me.Panel1.Controls.Add(Me.butShowX_NUCLEO_NFC02A1_UI)
         Me.Panel1.Controls.Add(Me.butShowX_NUCLEO_NFC01A1_UI)
+        Me.Panel1.AutoScroll = True
         Me.Panel1.Location = New System.Drawing.Point(331, 115)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(149, 210)

@@ -93,8 +93,8 @@ Public Class frm_X_NUCLEO_CONNECTION
             lblMainAction2.Enabled = True
             butInitDriverI2C.Enabled = True
             lblMainAction3.Enabled = False
-            butShowX_NUCLEO_NFC01A1_UI.Enabled = False
-            butShowX_NUCLEO_NFC02A1_UI.Enabled = False
+            butShowX_NUCLEO_NFC01A1_UI.Enabled = (strAddress = cSTM32_NFC01_FW_Address)
+            butShowX_NUCLEO_NFC02A1_UI.Enabled = (strAddress = cSTM32_NFC02_FW_Address)
             butShowX_NUCLEO_NFC04A1_UI.Enabled = False
             cboComPortsList.Enabled = False
         Else
@@ -145,8 +145,8 @@ Error_Exit:
             lblMainAction2.Enabled = True
             butInitDriverI2C.Enabled = True
             lblMainAction3.Enabled = False
-            butShowX_NUCLEO_NFC01A1_UI.Enabled = False
-            butShowX_NUCLEO_NFC02A1_UI.Enabled = False
+            butShowX_NUCLEO_NFC01A1_UI.Enabled = (strAddress = cSTM32_NFC01_FW_Address)
+            butShowX_NUCLEO_NFC02A1_UI.Enabled = (strAddress = cSTM32_NFC02_FW_Address)
             butShowX_NUCLEO_NFC04A1_UI.Enabled = False
         Else
             butConnectNucleoBoard.BackColor = System.Drawing.Color.LightCoral
@@ -158,6 +158,7 @@ Error_Exit:
             butShowX_NUCLEO_NFC02A1_UI.Enabled = False
             butShowX_NUCLEO_NFC04A1_UI.Enabled = False
             addLineLogWithoutNumber("STM32 Nucleo board cannot be detected on " & cboComPortsList.Text)
+            CloseSerialPortCom()
         End If
         addLineLogWithoutNumber("")
     End Sub

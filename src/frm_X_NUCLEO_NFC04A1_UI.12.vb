@@ -202,7 +202,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
             Case rdbNDEFformatMIMEmedia.Checked     ' MIME TYPE - Media
                 strNDEFmessageMsg = "MIME record added"
-                strNDEFrecord = NDEFMessageFormating_MAIN_MIME(txtMIMEmessage.Text, cboMIMEtype.Text)
+                strNDEFrecord = NDEFMessageFormating_MAIN_MIME(txtMIMEmessage.Text, cboMIMEtype.Text, False)
 
             Case rdbNDEFformatMIMEvarious.Checked     ' MIME TYPE - various
                 'TNF condition

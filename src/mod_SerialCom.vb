@@ -387,11 +387,9 @@ Module mod_SerialCom
 
         ' Buffer, offset and size are passed to the thread through shared fields, so only one read
         ' can be set up at a time.
-        With classcom
-            .buffer = buffer
-            .offset = offset
-            .size = count
-        End With
+        classcom.buffer = buffer
+        classcom.offset = offset
+        classcom.size = count
 
 
         ' Each pass starts a new reader thread and waits up to 500 ms for it. After the second

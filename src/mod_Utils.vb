@@ -4,8 +4,14 @@ Module mod_Utils
     ''' Both calls return nonzero on success, and the comparisons with False below treat zero as
     ''' failure.
     ''' </summary>
-    Public Declare Function QueryPerformanceCounter Lib "Kernel32" (ByRef X As Long) As Short
-    Public Declare Function QueryPerformanceFrequency Lib "Kernel32" (ByRef X As Long) As Short
+    Public Function QueryPerformanceCounter(ByRef X As Long) As Short
+        X = Stopwatch.GetTimestamp()
+        Return 1
+    End Function
+    Public Function QueryPerformanceFrequency(ByRef X As Long) As Short
+        X = Stopwatch.Frequency
+        Return 1
+    End Function
     Public startcount As Boolean = True, stopcount As Boolean = False
     ''' <summary>
     ''' With startcount, stores the start tick in Ctr1 and returns 1. With stopcount, returns
