@@ -57,7 +57,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         Me.txtNdefMessageText.Multiline = True
         Me.txtNdefMessageText.Name = "txtNdefMessageText"
         Me.txtNdefMessageText.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.txtNdefMessageText.Size = New System.Drawing.Size(665, 60)
+        Me.txtNdefMessageText.Size = New System.Drawing.Size(575, 60)
         Me.txtNdefMessageText.TabIndex = 2
         '
         'lblPleaseTypeUri
@@ -73,13 +73,13 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         '
         Me.txtNdefMessageUri.Location = New System.Drawing.Point(15, 155)
         Me.txtNdefMessageUri.Name = "txtNdefMessageUri"
-        Me.txtNdefMessageUri.Size = New System.Drawing.Size(440, 23)
+        Me.txtNdefMessageUri.Size = New System.Drawing.Size(370, 23)
         Me.txtNdefMessageUri.TabIndex = 4
         '
         'lblUriPrefix
         '
         Me.lblUriPrefix.AutoSize = True
-        Me.lblUriPrefix.Location = New System.Drawing.Point(470, 135)
+        Me.lblUriPrefix.Location = New System.Drawing.Point(400, 135)
         Me.lblUriPrefix.Name = "lblUriPrefix"
         Me.lblUriPrefix.Size = New System.Drawing.Size(76, 15)
         Me.lblUriPrefix.TabIndex = 5
@@ -89,9 +89,9 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         '
         Me.lstListOfUriPrefix.FormattingEnabled = True
         Me.lstListOfUriPrefix.ItemHeight = 15
-        Me.lstListOfUriPrefix.Location = New System.Drawing.Point(470, 155)
+        Me.lstListOfUriPrefix.Location = New System.Drawing.Point(400, 155)
         Me.lstListOfUriPrefix.Name = "lstListOfUriPrefix"
-        Me.lstListOfUriPrefix.Size = New System.Drawing.Size(210, 124)
+        Me.lstListOfUriPrefix.Size = New System.Drawing.Size(190, 109)
         Me.lstListOfUriPrefix.TabIndex = 6
         '
         'lblTextUriSp
@@ -147,7 +147,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         '
         'butSetDefaultValues
         '
-        Me.butSetDefaultValues.Location = New System.Drawing.Point(15, 245)
+        Me.butSetDefaultValues.Location = New System.Drawing.Point(15, 225)
         Me.butSetDefaultValues.Name = "butSetDefaultValues"
         Me.butSetDefaultValues.Size = New System.Drawing.Size(150, 35)
         Me.butSetDefaultValues.TabIndex = 21
@@ -159,7 +159,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         Me.cboUUDIexamples.FormattingEnabled = True
         Me.cboUUDIexamples.Location = New System.Drawing.Point(300, 173)
         Me.cboUUDIexamples.Name = "cboUUDIexamples"
-        Me.cboUUDIexamples.Size = New System.Drawing.Size(330, 23)
+        Me.cboUUDIexamples.Size = New System.Drawing.Size(290, 23)
         Me.cboUUDIexamples.TabIndex = 20
         '
         'txtBTUUID_1
@@ -364,7 +364,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblNDEFproprietaryWarning
         '
         Me.lblNDEFproprietaryWarning.AutoSize = True
-        Me.lblNDEFproprietaryWarning.Location = New System.Drawing.Point(15, 240)
+        Me.lblNDEFproprietaryWarning.Location = New System.Drawing.Point(15, 235)
         Me.lblNDEFproprietaryWarning.Name = "lblNDEFproprietaryWarning"
         Me.lblNDEFproprietaryWarning.Size = New System.Drawing.Size(274, 15)
         Me.lblNDEFproprietaryWarning.TabIndex = 2
@@ -385,7 +385,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         Me.txtBINARYmessage.Multiline = True
         Me.txtBINARYmessage.Name = "txtBINARYmessage"
         Me.txtBINARYmessage.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.txtBINARYmessage.Size = New System.Drawing.Size(665, 190)
+        Me.txtBINARYmessage.Size = New System.Drawing.Size(575, 180)
         Me.txtBINARYmessage.TabIndex = 1
         '
         'panNDEFvcard
@@ -432,15 +432,15 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'cboVcardTitle
         '
         Me.cboVcardTitle.FormattingEnabled = True
-        Me.cboVcardTitle.Location = New System.Drawing.Point(115, 40)
+        Me.cboVcardTitle.Location = New System.Drawing.Point(120, 38)
         Me.cboVcardTitle.Name = "cboVcardTitle"
-        Me.cboVcardTitle.Size = New System.Drawing.Size(215, 23)
+        Me.cboVcardTitle.Size = New System.Drawing.Size(170, 23)
         Me.cboVcardTitle.TabIndex = 4
         '
         'lblCountryRegion
         '
         Me.lblCountryRegion.AutoSize = True
-        Me.lblCountryRegion.Location = New System.Drawing.Point(350, 229)
+        Me.lblCountryRegion.Location = New System.Drawing.Point(305, 215)
         Me.lblCountryRegion.Name = "lblCountryRegion"
         Me.lblCountryRegion.Size = New System.Drawing.Size(113, 15)
         Me.lblCountryRegion.TabIndex = 31
@@ -449,7 +449,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblZipPostalCode
         '
         Me.lblZipPostalCode.AutoSize = True
-        Me.lblZipPostalCode.Location = New System.Drawing.Point(350, 198)
+        Me.lblZipPostalCode.Location = New System.Drawing.Point(305, 186)
         Me.lblZipPostalCode.Name = "lblZipPostalCode"
         Me.lblZipPostalCode.Size = New System.Drawing.Size(119, 15)
         Me.lblZipPostalCode.TabIndex = 29
@@ -458,7 +458,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblStateProvince
         '
         Me.lblStateProvince.AutoSize = True
-        Me.lblStateProvince.Location = New System.Drawing.Point(350, 167)
+        Me.lblStateProvince.Location = New System.Drawing.Point(305, 157)
         Me.lblStateProvince.Name = "lblStateProvince"
         Me.lblStateProvince.Size = New System.Drawing.Size(113, 15)
         Me.lblStateProvince.TabIndex = 27
@@ -467,7 +467,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblCity
         '
         Me.lblCity.AutoSize = True
-        Me.lblCity.Location = New System.Drawing.Point(350, 136)
+        Me.lblCity.Location = New System.Drawing.Point(305, 128)
         Me.lblCity.Name = "lblCity"
         Me.lblCity.Size = New System.Drawing.Size(39, 15)
         Me.lblCity.TabIndex = 25
@@ -476,7 +476,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblStreet
         '
         Me.lblStreet.AutoSize = True
-        Me.lblStreet.Location = New System.Drawing.Point(350, 105)
+        Me.lblStreet.Location = New System.Drawing.Point(305, 99)
         Me.lblStreet.Name = "lblStreet"
         Me.lblStreet.Size = New System.Drawing.Size(51, 15)
         Me.lblStreet.TabIndex = 23
@@ -485,7 +485,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblPhoneNumber
         '
         Me.lblPhoneNumber.AutoSize = True
-        Me.lblPhoneNumber.Location = New System.Drawing.Point(350, 43)
+        Me.lblPhoneNumber.Location = New System.Drawing.Point(305, 41)
         Me.lblPhoneNumber.Name = "lblPhoneNumber"
         Me.lblPhoneNumber.Size = New System.Drawing.Size(88, 15)
         Me.lblPhoneNumber.TabIndex = 19
@@ -494,7 +494,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'Label39
         '
         Me.Label39.AutoSize = True
-        Me.Label39.Location = New System.Drawing.Point(350, 74)
+        Me.Label39.Location = New System.Drawing.Point(305, 70)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(76, 15)
         Me.Label39.TabIndex = 21
@@ -503,7 +503,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblUri
         '
         Me.lblUri.AutoSize = True
-        Me.lblUri.Location = New System.Drawing.Point(15, 260)
+        Me.lblUri.Location = New System.Drawing.Point(15, 244)
         Me.lblUri.Name = "lblUri"
         Me.lblUri.Size = New System.Drawing.Size(33, 15)
         Me.lblUri.TabIndex = 17
@@ -511,106 +511,106 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         '
         'txtVcardUrl
         '
-        Me.txtVcardUrl.Location = New System.Drawing.Point(115, 257)
+        Me.txtVcardUrl.Location = New System.Drawing.Point(120, 241)
         Me.txtVcardUrl.Name = "txtVcardUrl"
-        Me.txtVcardUrl.Size = New System.Drawing.Size(215, 23)
+        Me.txtVcardUrl.Size = New System.Drawing.Size(170, 23)
         Me.txtVcardUrl.TabIndex = 18
         '
         'txtVcardFaxNumber
         '
-        Me.txtVcardFaxNumber.Location = New System.Drawing.Point(460, 71)
+        Me.txtVcardFaxNumber.Location = New System.Drawing.Point(415, 67)
         Me.txtVcardFaxNumber.Name = "txtVcardFaxNumber"
-        Me.txtVcardFaxNumber.Size = New System.Drawing.Size(220, 23)
+        Me.txtVcardFaxNumber.Size = New System.Drawing.Size(175, 23)
         Me.txtVcardFaxNumber.TabIndex = 22
         '
         'txtVcardPhoneNumber
         '
-        Me.txtVcardPhoneNumber.Location = New System.Drawing.Point(460, 40)
+        Me.txtVcardPhoneNumber.Location = New System.Drawing.Point(415, 38)
         Me.txtVcardPhoneNumber.Name = "txtVcardPhoneNumber"
-        Me.txtVcardPhoneNumber.Size = New System.Drawing.Size(220, 23)
+        Me.txtVcardPhoneNumber.Size = New System.Drawing.Size(175, 23)
         Me.txtVcardPhoneNumber.TabIndex = 20
         '
         'txtVcardAddressCountry
         '
-        Me.txtVcardAddressCountry.Location = New System.Drawing.Point(460, 226)
+        Me.txtVcardAddressCountry.Location = New System.Drawing.Point(415, 212)
         Me.txtVcardAddressCountry.Name = "txtVcardAddressCountry"
-        Me.txtVcardAddressCountry.Size = New System.Drawing.Size(220, 23)
+        Me.txtVcardAddressCountry.Size = New System.Drawing.Size(175, 23)
         Me.txtVcardAddressCountry.TabIndex = 32
         '
         'txtVcardAddressZIP
         '
-        Me.txtVcardAddressZIP.Location = New System.Drawing.Point(460, 195)
+        Me.txtVcardAddressZIP.Location = New System.Drawing.Point(415, 183)
         Me.txtVcardAddressZIP.Name = "txtVcardAddressZIP"
-        Me.txtVcardAddressZIP.Size = New System.Drawing.Size(220, 23)
+        Me.txtVcardAddressZIP.Size = New System.Drawing.Size(175, 23)
         Me.txtVcardAddressZIP.TabIndex = 30
         '
         'txtVcardAddressState
         '
-        Me.txtVcardAddressState.Location = New System.Drawing.Point(460, 164)
+        Me.txtVcardAddressState.Location = New System.Drawing.Point(415, 154)
         Me.txtVcardAddressState.Name = "txtVcardAddressState"
-        Me.txtVcardAddressState.Size = New System.Drawing.Size(220, 23)
+        Me.txtVcardAddressState.Size = New System.Drawing.Size(175, 23)
         Me.txtVcardAddressState.TabIndex = 28
         '
         'txtVcardAddressCity
         '
-        Me.txtVcardAddressCity.Location = New System.Drawing.Point(460, 133)
+        Me.txtVcardAddressCity.Location = New System.Drawing.Point(415, 125)
         Me.txtVcardAddressCity.Name = "txtVcardAddressCity"
-        Me.txtVcardAddressCity.Size = New System.Drawing.Size(220, 23)
+        Me.txtVcardAddressCity.Size = New System.Drawing.Size(175, 23)
         Me.txtVcardAddressCity.TabIndex = 26
         '
         'txtVcardAddressStreet
         '
-        Me.txtVcardAddressStreet.Location = New System.Drawing.Point(460, 102)
+        Me.txtVcardAddressStreet.Location = New System.Drawing.Point(415, 96)
         Me.txtVcardAddressStreet.Name = "txtVcardAddressStreet"
-        Me.txtVcardAddressStreet.Size = New System.Drawing.Size(220, 23)
+        Me.txtVcardAddressStreet.Size = New System.Drawing.Size(175, 23)
         Me.txtVcardAddressStreet.TabIndex = 24
         '
         'txtVcardJobTitle
         '
-        Me.txtVcardJobTitle.Location = New System.Drawing.Point(115, 195)
+        Me.txtVcardJobTitle.Location = New System.Drawing.Point(120, 183)
         Me.txtVcardJobTitle.Name = "txtVcardJobTitle"
-        Me.txtVcardJobTitle.Size = New System.Drawing.Size(215, 23)
+        Me.txtVcardJobTitle.Size = New System.Drawing.Size(170, 23)
         Me.txtVcardJobTitle.TabIndex = 14
         '
         'TextBox28
         '
-        Me.TextBox28.Location = New System.Drawing.Point(115, 164)
+        Me.TextBox28.Location = New System.Drawing.Point(120, 154)
         Me.TextBox28.Name = "TextBox28"
-        Me.TextBox28.Size = New System.Drawing.Size(215, 23)
+        Me.TextBox28.Size = New System.Drawing.Size(170, 23)
         Me.TextBox28.TabIndex = 12
         '
         'txtVcardOrganisation
         '
-        Me.txtVcardOrganisation.Location = New System.Drawing.Point(115, 133)
+        Me.txtVcardOrganisation.Location = New System.Drawing.Point(120, 125)
         Me.txtVcardOrganisation.Name = "txtVcardOrganisation"
-        Me.txtVcardOrganisation.Size = New System.Drawing.Size(215, 23)
+        Me.txtVcardOrganisation.Size = New System.Drawing.Size(170, 23)
         Me.txtVcardOrganisation.TabIndex = 10
         '
         'txtVcardEmail
         '
-        Me.txtVcardEmail.Location = New System.Drawing.Point(115, 226)
+        Me.txtVcardEmail.Location = New System.Drawing.Point(120, 212)
         Me.txtVcardEmail.Name = "txtVcardEmail"
-        Me.txtVcardEmail.Size = New System.Drawing.Size(215, 23)
+        Me.txtVcardEmail.Size = New System.Drawing.Size(170, 23)
         Me.txtVcardEmail.TabIndex = 16
         '
         'txtVcardFirstName
         '
-        Me.txtVcardFirstName.Location = New System.Drawing.Point(115, 102)
+        Me.txtVcardFirstName.Location = New System.Drawing.Point(120, 96)
         Me.txtVcardFirstName.Name = "txtVcardFirstName"
-        Me.txtVcardFirstName.Size = New System.Drawing.Size(215, 23)
+        Me.txtVcardFirstName.Size = New System.Drawing.Size(170, 23)
         Me.txtVcardFirstName.TabIndex = 8
         '
         'txtVcardName
         '
-        Me.txtVcardName.Location = New System.Drawing.Point(115, 71)
+        Me.txtVcardName.Location = New System.Drawing.Point(120, 67)
         Me.txtVcardName.Name = "txtVcardName"
-        Me.txtVcardName.Size = New System.Drawing.Size(215, 23)
+        Me.txtVcardName.Size = New System.Drawing.Size(170, 23)
         Me.txtVcardName.TabIndex = 6
         '
         'lblJobTitle
         '
         Me.lblJobTitle.AutoSize = True
-        Me.lblJobTitle.Location = New System.Drawing.Point(15, 198)
+        Me.lblJobTitle.Location = New System.Drawing.Point(15, 186)
         Me.lblJobTitle.Name = "lblJobTitle"
         Me.lblJobTitle.Size = New System.Drawing.Size(70, 15)
         Me.lblJobTitle.TabIndex = 13
@@ -619,7 +619,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblGroupeDivision
         '
         Me.lblGroupeDivision.AutoSize = True
-        Me.lblGroupeDivision.Location = New System.Drawing.Point(15, 167)
+        Me.lblGroupeDivision.Location = New System.Drawing.Point(15, 157)
         Me.lblGroupeDivision.Name = "lblGroupeDivision"
         Me.lblGroupeDivision.Size = New System.Drawing.Size(113, 15)
         Me.lblGroupeDivision.TabIndex = 11
@@ -628,7 +628,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblOrganisation
         '
         Me.lblOrganisation.AutoSize = True
-        Me.lblOrganisation.Location = New System.Drawing.Point(15, 136)
+        Me.lblOrganisation.Location = New System.Drawing.Point(15, 128)
         Me.lblOrganisation.Name = "lblOrganisation"
         Me.lblOrganisation.Size = New System.Drawing.Size(88, 15)
         Me.lblOrganisation.TabIndex = 9
@@ -637,7 +637,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblFirstName
         '
         Me.lblFirstName.AutoSize = True
-        Me.lblFirstName.Location = New System.Drawing.Point(15, 105)
+        Me.lblFirstName.Location = New System.Drawing.Point(15, 99)
         Me.lblFirstName.Name = "lblFirstName"
         Me.lblFirstName.Size = New System.Drawing.Size(76, 15)
         Me.lblFirstName.TabIndex = 7
@@ -646,7 +646,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblemail2
         '
         Me.lblemail2.AutoSize = True
-        Me.lblemail2.Location = New System.Drawing.Point(15, 229)
+        Me.lblemail2.Location = New System.Drawing.Point(15, 215)
         Me.lblemail2.Name = "lblemail2"
         Me.lblemail2.Size = New System.Drawing.Size(51, 15)
         Me.lblemail2.TabIndex = 15
@@ -655,7 +655,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblName
         '
         Me.lblName.AutoSize = True
-        Me.lblName.Location = New System.Drawing.Point(15, 74)
+        Me.lblName.Location = New System.Drawing.Point(15, 70)
         Me.lblName.Name = "lblName"
         Me.lblName.Size = New System.Drawing.Size(39, 15)
         Me.lblName.TabIndex = 5
@@ -664,7 +664,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         'lblTitle
         '
         Me.lblTitle.AutoSize = True
-        Me.lblTitle.Location = New System.Drawing.Point(15, 43)
+        Me.lblTitle.Location = New System.Drawing.Point(15, 41)
         Me.lblTitle.Name = "lblTitle"
         Me.lblTitle.Size = New System.Drawing.Size(45, 15)
         Me.lblTitle.TabIndex = 3
@@ -721,29 +721,29 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         '
         Me.txtMIMEvarioustype.Location = New System.Drawing.Point(15, 75)
         Me.txtMIMEvarioustype.Name = "txtMIMEvarioustype"
-        Me.txtMIMEvarioustype.Size = New System.Drawing.Size(665, 23)
+        Me.txtMIMEvarioustype.Size = New System.Drawing.Size(575, 23)
         Me.txtMIMEvarioustype.TabIndex = 4
         '
         'rdbTNF_EXTERNAL
         '
         Me.rdbTNF_EXTERNAL.AutoSize = True
-        Me.rdbTNF_EXTERNAL.Location = New System.Drawing.Point(390, 13)
+        Me.rdbTNF_EXTERNAL.Location = New System.Drawing.Point(330, 13)
         Me.rdbTNF_EXTERNAL.Name = "rdbTNF_EXTERNAL"
-        Me.rdbTNF_EXTERNAL.Size = New System.Drawing.Size(195, 19)
+        Me.rdbTNF_EXTERNAL.Size = New System.Drawing.Size(170, 19)
         Me.rdbTNF_EXTERNAL.TabIndex = 2
-        Me.rdbTNF_EXTERNAL.Text = "NFC external type (TNF 0x04)"
+        Me.rdbTNF_EXTERNAL.Text = "External type (TNF 0x04)"
         Me.rdbTNF_EXTERNAL.UseVisualStyleBackColor = True
         '
         'rdbTNF_MIME
         '
         Me.rdbTNF_MIME.AutoSize = True
         Me.rdbTNF_MIME.Checked = True
-        Me.rdbTNF_MIME.Location = New System.Drawing.Point(180, 13)
+        Me.rdbTNF_MIME.Location = New System.Drawing.Point(150, 13)
         Me.rdbTNF_MIME.Name = "rdbTNF_MIME"
-        Me.rdbTNF_MIME.Size = New System.Drawing.Size(183, 19)
+        Me.rdbTNF_MIME.Size = New System.Drawing.Size(146, 19)
         Me.rdbTNF_MIME.TabIndex = 1
         Me.rdbTNF_MIME.TabStop = True
-        Me.rdbTNF_MIME.Text = "MIME media type (TNF 0x02)"
+        Me.rdbTNF_MIME.Text = "MIME type (TNF 0x02)"
         Me.rdbTNF_MIME.UseVisualStyleBackColor = True
         '
         'txtMIMEvariousMessage
@@ -752,7 +752,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         Me.txtMIMEvariousMessage.Multiline = True
         Me.txtMIMEvariousMessage.Name = "txtMIMEvariousMessage"
         Me.txtMIMEvariousMessage.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.txtMIMEvariousMessage.Size = New System.Drawing.Size(665, 120)
+        Me.txtMIMEvariousMessage.Size = New System.Drawing.Size(575, 120)
         Me.txtMIMEvariousMessage.TabIndex = 6
         '
         'Label17
@@ -795,7 +795,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         Me.panNDEFformatOptions.Controls.Add(Me.rdbNDEFformatText)
         Me.panNDEFformatOptions.Location = New System.Drawing.Point(6, 15)
         Me.panNDEFformatOptions.Name = "panNDEFformatOptions"
-        Me.panNDEFformatOptions.Size = New System.Drawing.Size(190, 195)
+        Me.panNDEFformatOptions.Size = New System.Drawing.Size(165, 195)
         Me.panNDEFformatOptions.TabIndex = 39
         '
         'rdbNDEFformatMIMEproprietary
@@ -813,9 +813,9 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         Me.rdbNDEFformatMIMEvarious.AutoSize = True
         Me.rdbNDEFformatMIMEvarious.Location = New System.Drawing.Point(13, 146)
         Me.rdbNDEFformatMIMEvarious.Name = "rdbNDEFformatMIMEvarious"
-        Me.rdbNDEFformatMIMEvarious.Size = New System.Drawing.Size(164, 19)
+        Me.rdbNDEFformatMIMEvarious.Size = New System.Drawing.Size(96, 19)
         Me.rdbNDEFformatMIMEvarious.TabIndex = 6
-        Me.rdbNDEFformatMIMEvarious.Text = "MIME various / External"
+        Me.rdbNDEFformatMIMEvarious.Text = "MIME various"
         Me.rdbNDEFformatMIMEvarious.UseVisualStyleBackColor = True
         '
         'rdbNDEFformatMIMEmedia
