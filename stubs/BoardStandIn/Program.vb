@@ -43,7 +43,8 @@ Module Program
                 If cmd = &H11 Then data = data.Concat(ReadBytes(data(3) * 256 + data(4))).ToArray()
                 ReadBytes(2)
                 Dim status As Byte = StatusOK
-                Reply(status, shield.Answer(cmd, data, status))
+                Dim answer() As Byte = shield.Answer(cmd, data, status)
+                Reply(status, answer)
             End If
         Loop
     End Sub
