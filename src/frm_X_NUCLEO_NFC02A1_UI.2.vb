@@ -140,7 +140,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
 
     End Sub
 
-    Private Sub Form1_MouseWheel(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Form1_MouseWheel(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ListViewEEPROM.MouseWheel
         ' Scrolling up (positive Delta) does nothing. Scrolling down, or a zero Delta, refreshes
         ' the EEPROM table.
         If e.Delta > 0 Then
@@ -153,7 +153,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         displayResult(ListViewEEPROM)
     End Sub
 
-    Private Sub ListView_KeyPress(sender As Object, e As KeyEventArgs)
+    Private Sub ListView_KeyPress(sender As Object, e As KeyEventArgs) Handles ListViewEEPROM.KeyDown
         Select Case e.KeyCode
             ' Only the Down arrow triggers a refresh. Other keys, including Up, are ignored.
             Case Keys.Down

@@ -344,7 +344,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         If mskFillPage.MaskCompleted = True Then
 
             ' CLng throws InvalidCastException if the combo text is empty or not a number.
-            intDataNumber = CLng(cboRAMwriteBytesNumber.Text)
+            intDataNumber = CLng(If(tabAREAs.SelectedTab.Name = "tabEEPROM", cboEEPROMwriteBytesNumber.Text, cboRAMwriteBytesNumber.Text))
             ' This is the same split as PageWriteMask and has to match the layout that routine
             ' last built. Otherwise the text lands in boxes whose masks have a different length.
             ' With gORG = 16, 40 bytes and "A5" typed, pages 0 and 1 get "A5 " sixteen times and
@@ -422,17 +422,17 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
     End Sub
 
     ''' <summary>
-    ''' Performs the same fill as mskFillPage_TextChanged. It is gated on the text not being "__"
-    ''' instead of on MaskCompleted.
+    ''' Performs the same fill as mskFillPage_TextChanged. It is gated on the text not being empty
+    ''' instead of on MaskCompleted (the "__" set on opening the panel reads back as "").
     ''' </summary>
-    Private Sub mskFillPage_LostFocus()
+    Private Sub mskFillPage_LostFocus() Handles mskFillPage.LostFocus
         Dim i As Integer, intAutoFill As String, intPageNumber As Long, intDataNumber As Long,
            intLastpageData As Long, strFillPageData As String, strFillPage As String
 
-        If Not mskFillPage.Text = "__" Then   'Verify if a character has been inserted
+        If Not mskFillPage.Text = "" Then   'Verify if a character has been inserted
 
             ' CLng throws InvalidCastException if the combo text is empty or not a number.
-            intDataNumber = CLng(cboRAMwriteBytesNumber.Text)
+            intDataNumber = CLng(If(tabAREAs.SelectedTab.Name = "tabEEPROM", cboEEPROMwriteBytesNumber.Text, cboRAMwriteBytesNumber.Text))
             ' Same page split as PageWriteMask and mskFillPage_TextChanged; all three must agree.
             intPageNumber = (intDataNumber - 1) \ gORG
             intLastpageData = (intDataNumber - 1) Mod gORG

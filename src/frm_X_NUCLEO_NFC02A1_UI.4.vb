@@ -60,6 +60,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         lngAddressHigh = &H1FFF
         lngNbBytes = lngAddressHigh + 1
         ST25DV_read(&HA6, lngAddressLow, lngNbBytes)
+        firstadress = lngAddressLow
         ' Set just before displayResults, which receives the total byte count rather than the
         ' number of chunks.
         finishDisplay = True
@@ -89,6 +90,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         ' will not convert to the UInt32 parameter.
         lngNbBytes = lngAddressHigh - lngAddressLow + 1
         ST25DV_read(&HA6, lngAddressLow, lngNbBytes)
+        firstadress = lngAddressLow
         finishDisplay = True
         displayResults(ListViewEEPROM, lngNbBytes)
 
@@ -117,6 +119,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         lngAddressHigh = &H2107
         lngNbBytes = lngAddressHigh - lngAddressLow + 1
         ST25DV_read(&HA6, lngAddressLow, lngNbBytes)
+        firstadress = lngAddressLow - &H2008
         finishDisplay = True
         displayResults(ListViewRAM, lngNbBytes)
 
@@ -218,7 +221,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
             ' frame.
             frame = frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
             'send and receive frame by communication
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text() = SerialSendReceiveData(frame, (7 + CInt("&h" + bytesNumber)))
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text() = SerialSendReceiveData(frame, (8 + CInt("&h" + bytesNumber)))
 
         Else
             MsgBox("There are no Com Ports detected!")
@@ -253,7 +256,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
             lngAddressHighTemp = CLng("&h" & txtEEPROMwriteAddressHigh.Text) And &HFFFF&
             lngNbBytesTemp = CLng(cboEEPROMwriteBytesNumber.Text)
             lngSteppingTemp = CLng(cboWriteEEPROMStepping.Text)
-        ElseIf (tabAREAs.SelectedTab.Name = "tabFTM") Then
+        ElseIf (tabAREAs.SelectedTab.Name = "tabRAM") Then
             ' Low and high are equal here, so the do-while loop below writes exactly once at
             ' 0x2008.
             lngAddressLowTemp = &H2008

@@ -101,6 +101,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
 
 
         ST25DV_read(&HA6, begin, nb)
+        firstadress = begin - &H2008
 
         finishDisplay = True
         displayResults(ListViewRAM, nb)
