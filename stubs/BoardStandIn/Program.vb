@@ -42,9 +42,7 @@ Module Program
                 data = head.Skip(2).ToArray()
                 If cmd = &H11 Then data = data.Concat(ReadBytes(data(3) * 256 + data(4))).ToArray()
                 ReadBytes(2)
-                Dim status As Byte = StatusOK
-                Dim answer() As Byte = shield.Answer(cmd, data, status)
-                Reply(status, answer)
+                AnswerShield(cmd, data)
             End If
         Loop
     End Sub
@@ -58,11 +56,14 @@ Module Program
             Case &H11 : driverInit = False : Reply(StatusOK, {})
             Case &H12 : Reply(StatusOK, {CByte(If(driverInit, 1, 0))})
             Case &H13 : Reply(If(data(0) <= 5, StatusOK, StatusCmdError), {})
-            Case Else
-                Dim status As Byte = StatusOK
-                Dim answer() As Byte = shield.Answer(cmd, data, status)
-                Reply(status, answer)
+            Case Else : AnswerShield(cmd, data)
         End Select
+    End Sub
+
+    Private Sub AnswerShield(cmd As Byte, data() As Byte)
+        Dim status As Byte = StatusOK
+        Dim answer() As Byte = shield.Answer(cmd, data, status)
+        Reply(status, answer)
     End Sub
 
     Private Sub Reply(status As Byte, data() As Byte)
