@@ -157,7 +157,7 @@ Public Class Memoire
     Private _contenu
     Public Property Contenu(i As Long)
         Get
-            Contenu = _contenu
+            Contenu = mvarContenu(i)
         End Get
         Set(value)
             _contenu = value

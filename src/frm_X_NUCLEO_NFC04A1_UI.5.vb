@@ -327,12 +327,12 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' <summary>
     ''' Runs only once both fill digits are typed, then overwrites every visible row with that byte,
     ''' discarding per-row edits. The row and byte split uses the same formula as EEPROMWriteMask,
-    ''' recomputed from cboFTMwriteBytesNumber. That text must hold a number, or CLng raises an
+    ''' recomputed from cboEEPROMwriteBytesNumber. That text must hold a number, or CLng raises an
     ''' exception.
     ''' </summary>
     Private Sub mskFillPage_TextChanged(sender As System.Object, e As System.EventArgs) Handles mskFillEEPROM.TextChanged
         If mskFillEEPROM.MaskCompleted Then
-            Dim intBytesNumber As Long = CLng(cboFTMwriteBytesNumber.Text)
+            Dim intBytesNumber As Long = CLng(cboEEPROMwriteBytesNumber.Text)
             Dim intRowNumber As Long = (intBytesNumber - 1) \ gMemoryOrganisation
             Dim intByteNumber As Long = (intBytesNumber - 1) Mod gMemoryOrganisation
             Dim intMask As String = Nothing
@@ -407,7 +407,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' </summary>
     Private Sub mskFillPage_LostFocus()
         If mskFillEEPROM.Text <> "__" Then
-            Dim intBytesNumber As Long = CLng(cboFTMwriteBytesNumber.Text)
+            Dim intBytesNumber As Long = CLng(cboEEPROMwriteBytesNumber.Text)
             Dim intRowNumber As Long = (intBytesNumber - 1) \ gMemoryOrganisation
             Dim intByteNumber As Long = (intBytesNumber - 1) Mod gMemoryOrganisation
             Dim intMask As String = Nothing
