@@ -328,7 +328,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         size = 1
         pave = (size - 1) \ gMemoryOrganisation
 
-        addLineLog("READ DYNAMIC REGISTER (address 0x2007) :")
+        addLineLog("READ DYNAMIC REGISTER (address 0x2006) :")
         Nbytes_read = ST25DV_read_data(address, size, Fulldata)
 
         ' Success is judged from the connection form's status text, not from Nbytes_read.

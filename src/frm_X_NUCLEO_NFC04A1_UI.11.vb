@@ -115,7 +115,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         End Select
 
         'Draw  an arrow indicating that data are hold in subsequent boxes
-        If ProcessDataBit And (gridDynamicREGISTERS.Rows(iSelectedRow).Cells(2).Value <> "") Then
+        If ProcessDataBit AndAlso (gridDynamicREGISTERS.Rows(iSelectedRow).Cells(2).Value <> "") Then
             pictDynamicREGISTERSarrow.Visible = True
             ' For row 6 the bit grid is placed level with row 5 instead of row 6. The arrow still
             ' points at row 6.

@@ -235,11 +235,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
                 Exit Select
         End Select
 
-        ' The condition uses And, not AndAlso, so the grid lookup runs even when addressOK is
-        ' False. iSelectedRow must therefore be a valid row index of gridStaticREGISTERS on every
-        ' call, including calls that reach Case Else. An empty value cell leaves the arrow hidden
-        ' and the bits grid hidden and blanked, even for a known register.
-        If addressOK And gridStaticREGISTERS.Rows(iSelectedRow).Cells(2).Value <> "" Then
+        ' The grid is only looked up for a known register, so a header click (row -1) reaching
+        ' Case Else is safe. An empty value cell leaves the arrow hidden and the bits grid hidden
+        ' and blanked, even for a known register.
+        If addressOK AndAlso gridStaticREGISTERS.Rows(iSelectedRow).Cells(2).Value <> "" Then
             pictStaticREGISTERSarrow.Visible = True
             ' The arrow's top is 25 + 22 * row. For example, row 3 gives 25 + 66 = 91, and row 15
             ' gives 355.

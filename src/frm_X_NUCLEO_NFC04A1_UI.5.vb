@@ -405,7 +405,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' Same fill as mskFillPage_TextChanged, but gated only on the text differing from "__". It
     ''' does not require a completed mask, so it also runs when a single digit has been entered.
     ''' </summary>
-    Private Sub mskFillPage_LostFocus()
+    Private Sub mskFillPage_LostFocus(sender As Object, e As EventArgs) Handles mskFillEEPROM.LostFocus
         If mskFillEEPROM.Text <> "__" Then
             Dim intBytesNumber As Long = CLng(cboEEPROMwriteBytesNumber.Text)
             Dim intRowNumber As Long = (intBytesNumber - 1) \ gMemoryOrganisation
@@ -476,7 +476,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' Any other key gets SuppressKeyPress, which also marks the event handled, so its character
     ''' never reaches the field.
     ''' </summary>
-    Private Sub mskFillPage_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub mskFillPage_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles mskFillEEPROM.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
@@ -485,67 +485,67 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' <summary>
     ''' Same hex-digit filter as mskFillPage_KeyDown, repeated once per row field.
     ''' </summary>
-    Private Sub PWData_0_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_0_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_0.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
-    Private Sub PWData_1_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_1_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_1.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
-    Private Sub PWData_2_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_2_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_2.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
-    Private Sub PWData_3_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_3_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_3.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
-    Private Sub PWData_4_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_4_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_4.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
-    Private Sub PWData_5_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_5_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_5.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
-    Private Sub PWData_6_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_6_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_6.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
-    Private Sub PWData_7_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_7_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_7.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
-    Private Sub PWData_8_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_8_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_8.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
-    Private Sub PWData_9_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_9_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_9.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
-    Private Sub PWData_10_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWData_10_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_10.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called

@@ -7,27 +7,27 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' <summary>
     ''' This is the same hex-only key test used for the FTM rows and the fill box.
     ''' </summary>
-    Private Sub PWData_11_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub PWData_11_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataEEPROM_11.KeyDown
         If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
-    Private Sub PWData_12_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub PWData_12_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataEEPROM_12.KeyDown
         If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
-    Private Sub PWData_13_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub PWData_13_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataEEPROM_13.KeyDown
         If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
-    Private Sub PWData_14_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub PWData_14_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataEEPROM_14.KeyDown
         If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
-    Private Sub PWData_15_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub PWData_15_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataEEPROM_15.KeyDown
         If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
@@ -436,7 +436,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' This does the same fill as mskFillFTM_TextChanged. Its row split has to stay in step with
     ''' that handler and with FTMWriteMask.
     ''' </summary>
-    Private Sub mskFillFTM_LostFocus()
+    Private Sub mskFillFTM_LostFocus(sender As Object, e As EventArgs) Handles mskFillFTM.LostFocus
 
         If mskFillFTM.Text = "__" Then
             Exit Sub

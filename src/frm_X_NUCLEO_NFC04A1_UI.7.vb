@@ -89,7 +89,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     End Sub
 
     ' This event is raised each time the text of the mskFillPASSWORD MaskedTextBox changes
-    Private Sub mskFillPASSWORD_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mskFillPASSWORD_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mskFillPASSWORD.TextChanged
         ' MaskCompleted turns true only once both digits of the byte are typed, so a
         ' half-entered byte does not fill the password.
         If mskFillPASSWORD.MaskCompleted Then
@@ -114,7 +114,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         End If
     End Sub
 
-    Private Sub mskFillPASSWORD_LostFocus()
+    Private Sub mskFillPASSWORD_LostFocus(sender As Object, e As EventArgs) Handles mskFillPASSWORD.LostFocus
         ' Unlike the TextChanged handler, this fills on any text other than "__", so a partly
         ' typed byte is repeated too. "__" is the same placeholder the write panels' fill
         ' boxes are reset to.
@@ -137,7 +137,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         End If
     End Sub
 
-    Private Sub mskFillPASSWORD_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub mskFillPASSWORD_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mskFillPASSWORD.KeyDown
         ' This is the same filter as the PWDataFTM handlers. The fill box takes one byte as
         ' two hex digits.
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
@@ -145,7 +145,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         End If
     End Sub
 
-    Private Sub PWDataPASSWORD_0_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub PWDataPASSWORD_0_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWDataPASSWORD_0.KeyDown
         If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
             e.SuppressKeyPress = True
         End If
@@ -205,7 +205,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         Dim returnCode As Long
         Dim chaineAdresse As String
         Dim NbGrandesLignesIol, NbPetitesLignesIol As Long
-        LogModule.addLineLog("READ EEPROM from adress 0x000 to address 0x01FF :")
+        LogModule.addLineLog("READ EEPROM from adress 0x0000 to address 0x1FFF :")
         returnCode = ST25DV_read(lngAddressLow, lngNbBytes2Read, EEPROMmemory)
         lstReadEEPROMView.Items.Clear()
         lstReadEEPROMView.Visible = True
