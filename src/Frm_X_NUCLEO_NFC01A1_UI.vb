@@ -524,7 +524,7 @@ ExitLine:
             ' Both addresses are taken as currently typed on the connection form.
             FullFrame = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(FullFrame, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(FullFrame, 9)
         Else
             MsgBox("There are no Com Ports detected!")
         End If
@@ -586,7 +586,7 @@ ExitLine:
 
             FullFrame = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(FullFrame, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(FullFrame, 9)
         Else
             MsgBox("There are no Com Ports detected!")
         End If

@@ -98,7 +98,7 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
 
         If (chkPresentI2CPassword.Checked = True) Then
             addLineLogWithoutNumber("Send Verify Password command with I2C password " & txtI2CPasswordValue.Text & ")")
-            dummy = Verify("03", txtI2CPasswordValue.Text)
+            dummy = Verify("0003", txtI2CPasswordValue.Text)
             If (Mid$(dummy, 1, 4) = "9000") Then
                 addLineLogWithoutNumber("-> OK (SW=9000)")
             Else

@@ -24,7 +24,7 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
                                               frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & _
                                               frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
             ' Wait Response and store it in the Reponse Text Box
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 9)
         Else
             MsgBox("There are no Com Ports detected!")
         End If
@@ -96,7 +96,7 @@ Quit:
                                               frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & _
                                               frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
             ' Wait Response and store it in the Reponse Text Box
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 9)
         Else
             MsgBox("There are no Com Ports detected!")
         End If
@@ -253,7 +253,7 @@ Quit:
                                               frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & _
                                               frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
             ' Wait Response and store it in the Reponse Text Box
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 9)
         Else
             MsgBox("There are no Com Ports detected!")
         End If
@@ -336,7 +336,7 @@ Quit:
                                               frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
             ' Wait Response and store it in the Reponse Text Box
 
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, CUInt(7 + CInt("&h" & bytesNumber)))
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, CUInt(9 + CInt("&h" & bytesNumber)))
         Else
             MsgBox("There are no Com Ports detected!")
         End If
@@ -411,7 +411,7 @@ Quit:
                                               frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
             ' Wait Response and store it in the Reponse Text Box
 
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, CUInt(7 + CInt("&h" & bytesNumber)))
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, CUInt(9 + CInt("&h" & bytesNumber)))
         Else
             MsgBox("There are no Com Ports detected!")
         End If
@@ -484,7 +484,7 @@ Quit:
                                               frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & _
                                               frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
             ' Wait Response and store it in the Reponse Text Box
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 9)
         Else
             MsgBox("There are no Com Ports detected!")
         End If
@@ -497,7 +497,7 @@ Quit:
     ''' Only the exact text "0x10" shows the data field. Any other selection, including an empty
     ''' one, hides it.
     ''' </summary>
-    Private Sub cboVerifyLc_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboVerifyLc_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboVerifyLc.SelectedIndexChanged
         If cboVerifyLc.Text = "0x10" Then ' present
             lblVerifyData.Visible = True
             txtVerifyData.Visible = True

@@ -15,9 +15,10 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
         'Send command message in the LOG file
         Call addLineLog("Send Verify command")
         Dim strResponse As String
-        ' The control texts are passed as typed. Nothing here checks that they are hex or have an
-        ' even length.
-        strResponse = Verify(cboVerifyPasswordIdentification.Text, txtVerifyData.Text)
+        ' The control texts are passed as typed, the password only while Lc is 0x10 (with Lc 0x00
+        ' the tag tells whether the password is still required). Nothing here checks that they
+        ' are hex or have an even length.
+        strResponse = Verify(cboVerifyPasswordIdentification.Text, If(cboVerifyLc.Text = "0x10", txtVerifyData.Text, ""))
         ' The first four characters of the reply, with spaces already removed, are read as the
         ' status word. A shorter reply gives a shorter string, so an empty reply falls into Case
         ' Else.
@@ -71,7 +72,7 @@ L2:
             strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
             ' Shown when _NucleoBoard is False. No frame is sent, and the response box keeps its
@@ -145,7 +146,7 @@ L2:
             strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
             ' Without a board nothing is sent, and the following line returns the previous
@@ -216,7 +217,7 @@ L2:
             strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
             ' Without a board nothing is sent, and the following line returns the previous
@@ -289,7 +290,7 @@ L2:
             strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
             ' Without a board nothing is sent, and the following line returns the previous
@@ -360,7 +361,7 @@ L2:
             strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
             ' Without a board nothing is sent, and the following line returns the previous
@@ -432,7 +433,7 @@ L2:
             strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
             ' Without a board nothing is sent, and the following line returns the previous
@@ -503,7 +504,7 @@ L2:
             strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 7)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
             ' Without a board nothing is sent, and the following line returns the previous

@@ -20,7 +20,7 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             ' Fields are joined in this fixed order with no separators.
             Dim txxx As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(txxx, 7)       'waiting time 700 msec
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(txxx, 9)
         Else
             MsgBox("There are no Com Ports detected!")
         End If
@@ -90,7 +90,7 @@ EndModule:
             ' With empty data the length field encodes 0 bytes.
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             Dim txxx As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(txxx, 6)  'waiting time 600 msec
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(txxx, 8)
         Else
             MsgBox("There are no Com Ports detected!")
         End If

@@ -828,6 +828,73 @@ byePassErrorHandler:
         End If
     End Sub
 
+    ''' <summary>
+    ''' Builds one record of the checked format from its panel's fields (mod_NDEF_format) and adds it
+    ''' to the message being prepared, whose decoded records the preparation view shows. A vCard is
+    ''' built from its fields only; the proprietary format builds no record.
+    ''' </summary>
+    Private Sub butAddRecordToNDEFfile_Click(sender As System.Object, e As System.EventArgs) Handles butAddRecordToNDEFfile.Click
+        Dim strNDEFrecord As String = ""
+
+        Select Case True
+            Case rdbNDEFformatText.Checked
+                strNDEFrecord = NDEFMessageFormating_MAIN_TEXT(txtNdefMessageText.Text)
+            Case rdbNDEFformatUri.Checked
+                strNDEFrecord = NDEFMessageFormating_MAIN_URI(txtNdefMessageUri.Text)
+            Case rdbNDEFformatSmartPoster.Checked
+                strNDEFrecord = NDEFMessageFormating_MAIN_SmartPoster(txtNdefMessageText.Text, txtNdefMessageUri.Text, "")
+            Case rdbNDEFformatMIMEvcard.Checked
+                If rdbVcardConfigByField.Checked Then
+                    strNDEFrecord = NDEFMessageFormating_MAIN_CUSTOM_Vcard(cboVcardTitle.Text, txtVcardFirstName.Text, txtVcardName.Text, txtVcardOrganisation.Text, txtVcardJobTitle.Text, txtVcardPhoneNumber.Text, txtVcardFaxNumber.Text, txtVcardAddressStreet.Text, txtVcardAddressCity.Text, txtVcardAddressState.Text, txtVcardAddressZIP.Text, txtVcardAddressCountry.Text, txtVcardUrl.Text, txtVcardEmail.Text)
+                End If
+            Case rdbNDEFformatMIMEBTpairing.Checked
+                strNDEFrecord = NDEFMessageFormating_MAIN_BlueTooth(chkOpt16bitServiceClass.Checked, txtBTUUID_0.Text, txtBTUUID_1.Text, chkOptClassOfDevice.Checked, txtBTClassDevice_0.Text, txtBTClassDevice_1.Text, txtBTClassDevice_2.Text, txtBTdeviceAddress_0.Text, txtBTdeviceAddress_1.Text, txtBTdeviceAddress_2.Text, txtBTdeviceAddress_3.Text, txtBTdeviceAddress_4.Text, txtBTdeviceAddress_5.Text, chkOptLocalName.Checked, txtBTLocalName.Text)
+            Case rdbNDEFformatMIMEmedia.Checked
+                strNDEFrecord = NDEFMessageFormating_MAIN_MIME(txtMIMEmessage.Text, cboMIMEtype.Text, False)
+            Case rdbNDEFformatMIMEvarious.Checked
+                ' The last argument asks for the external type, the TNF choice other than MIME.
+                strNDEFrecord = NDEFMessageFormating_MAIN_MIME(txtMIMEvariousMessage.Text, txtMIMEvarioustype.Text, Not rdbTNF_MIME.Checked)
+        End Select
+
+        If strNDEFrecord = "" Or strNDEFrecord = "///ERROR\\\" Then Exit Sub
+
+        ' Records are kept from index 1, where the write sequence takes them.
+        glngMNRnumber = glngMNRnumber + 1
+        gastrNDEFrecords(glngMNRnumber) = strNDEFrecord
+        If glngMNRnumber = 1 Then txtMultiNdefRecords = ""
+        txtMultiNdefRecords = txtMultiNdefRecords & "RECORD N°" & glngMNRnumber & " --------------------------------------------------------" & vbCrLf & strDecodeNdefMessageMAIN_MultiRecords(strNDEFrecord) & vbCrLf & vbCrLf
+        rtfMultiNdefRecords.Text = txtMultiNdefRecords
+    End Sub
+
+    ''' <summary>
+    ''' Empties the prepared message, so the next record added is record 1 again.
+    ''' </summary>
+    Private Sub butClearNDEFMessage_Click(sender As System.Object, e As System.EventArgs) Handles butClearNDEFMessage.Click
+        Array.Clear(gastrNDEFrecords, 0, gastrNDEFrecords.Length)
+        glngMNRnumber = 0
+        txtMultiNdefRecords = "EMPTY NDEF MESSAGE"
+        rtfMultiNdefRecords.Text = txtMultiNdefRecords
+    End Sub
+
+    ''' <summary>
+    ''' Sample Bluetooth values; the second UUID is cleared so only one service class is filled in.
+    ''' </summary>
+    Private Sub butSetDefaultValues_Click(sender As System.Object, e As System.EventArgs) Handles butSetDefaultValues.Click
+        txtBTLocalName.Text = "Logitech Boombox"
+        txtBTClassDevice_0.Text = "24"
+        txtBTClassDevice_1.Text = "24"
+        txtBTClassDevice_2.Text = "14"
+        txtBTUUID_0.Text = "110B"
+        txtBTUUID_1.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' Choosing a prefix replaces the whole URI text with it.
+    ''' </summary>
+    Private Sub lstListOfUriPrefix_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles lstListOfUriPrefix.SelectedIndexChanged
+        txtNdefMessageUri.Text = lstListOfUriPrefix.Text
+    End Sub
+
 #End Region
 
 

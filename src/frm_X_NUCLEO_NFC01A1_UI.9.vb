@@ -359,4 +359,123 @@ sequence_end:
         ' ----- END OF MAIN SEQUENCE -----
     End Sub
 
+    Private Sub butReadCCfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butReadCCfile.Click
+        addLineLogWithoutNumber("")
+        addLineLog("---- READ CC FILE SEQUENCE ----")
+        ReadFileIntoGrid("E103", gridCCfile)
+    End Sub
+
+    Private Sub butReadSYSTEMFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butReadSYSTEMFile.Click
+        addLineLogWithoutNumber("")
+        addLineLog("---- READ SYSTEM FILE SEQUENCE ----")
+        ReadFileIntoGrid("E101", gridSYSTEMfile)
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as the NDEF file read: session, Select Application, Select File, Read Binary of the
+    ''' file's two-byte length, then of the whole file, and Deselect. Each grid row's field runs from
+    ''' the offset in its first column up to the next row's offset (the last one up to the end of the
+    ''' file), and its bytes fill the value column.
+    ''' </summary>
+    Private Sub ReadFileIntoGrid(ByVal strFileID As String, ByVal grid As System.Windows.Forms.DataGridView)
+        Dim lngFileLength As Long
+        Dim lngStart As Long
+        Dim lngEnd As Long
+        Dim i As Integer
+        Dim sw As String
+
+        On Error GoTo sequence_error_COM
+
+        For i = 0 To grid.Rows.Count - 1
+            grid.Rows(i).Cells(1).Value = ""
+        Next i
+
+        EnableButtons(False)
+
+        ' ----- GET or KILL SESSION -----
+        If GetKillSession = 1 Then
+            addLineLogWithoutNumber("Send Get Session command")
+            sw = GetSession()
+        Else
+            addLineLogWithoutNumber("Send Kill Session command")
+            sw = KillSession()
+        End If
+
+        addLineLogWithoutNumber("Send Select Application command")
+        If Not bStatusWordOK(SelectAppli()) Then GoTo sequence_error
+
+        addLineLogWithoutNumber("Send Select File command (" & strFileID & ")")
+        If Not bStatusWordOK(SelectFile(strFileID)) Then GoTo sequence_error
+
+        addLineLogWithoutNumber("Send Read Binary command : read file length")
+        sw = ReadBinary("0000", "02")
+        If Not bStatusWordOK(sw) Then GoTo sequence_error
+        lngFileLength = CLng("&h" & Mid(sw, 1, 4))
+
+        addLineLogWithoutNumber("Send Read Binary command : read file (" & lngFileLength & " bytes)")
+        sw = ReadBinary("0000", i2hhh(lngFileLength, 2))
+        If Not bStatusWordOK(sw) Then GoTo sequence_error
+
+        For i = 0 To grid.Rows.Count - 1
+            lngStart = CLng("&h" & Mid(grid.Rows(i).Cells(0).Value, 3))
+            If i < grid.Rows.Count - 1 Then
+                lngEnd = CLng("&h" & Mid(grid.Rows(i + 1).Cells(0).Value, 3))
+            Else
+                lngEnd = lngFileLength
+            End If
+            grid.Rows(i).Cells(1).Value = Mid(sw, lngStart * 2 + 1, (lngEnd - lngStart) * 2)
+        Next i
+
+        ' ----- DESELECT -----
+        addLineLogWithoutNumber("Send Deselect command")
+        sw = Deselect()
+        If (Mid(sw, 3, 2) = "C2") Then
+            addLineLogWithoutNumber("-> Deselect OK (answer = 0xC2)")
+        Else
+            If strReturnCodeAnalysis(Mid(sw, 1, 4)) <> "" Then
+                addLineLogWithoutNumber("-> HS (" & strReturnCodeAnalysis(Mid(sw, 1, 4)))
+            Else
+                addLineLogWithoutNumber("-> HS : SW=" & Mid(sw, 1, 4))
+            End If
+            GoTo sequence_error
+        End If
+
+        GoTo sequence_end
+
+sequence_error:
+        addLineLogWithoutNumber("!!! ERROR DETECTED : Process stopped due to error code return")
+        addLineLogWithoutNumber("Send Deselect command to close I2C session")
+        sw = Deselect()
+        If (Mid(sw, 3, 2) = "C2") Then
+            addLineLogWithoutNumber("-> Deselect OK (answer = 0xC2)")
+        Else
+            If strReturnCodeAnalysis(Mid(sw, 1, 4)) <> "" Then
+                addLineLogWithoutNumber("-> HS (" & strReturnCodeAnalysis(Mid(sw, 1, 4)))
+            Else
+                addLineLogWithoutNumber("-> HS : SW=" & Mid(sw, 1, 4))
+            End If
+        End If
+        GoTo sequence_end
+sequence_error_COM:
+        addLineLogWithoutNumber("!!! Process stopped due to communication error")
+sequence_end:
+        EnableButtons(True)
+    End Sub
+
+    ''' <summary>
+    ''' Logs the status word of a reply and tells whether it is 9000. Read data come before it, so a
+    ''' good reply ends with 9000, and a failed one is the status word alone. A reply shorter than
+    ''' four characters raises an error, which the caller reports as a communication error.
+    ''' </summary>
+    Private Function bStatusWordOK(ByVal strResponse As String) As Boolean
+        bStatusWordOK = (Mid(strResponse, Len(strResponse) - 3, 4) = "9000")
+        If bStatusWordOK Then
+            addLineLogWithoutNumber("-> OK : SW=9000")
+        ElseIf strReturnCodeAnalysis(Mid(strResponse, 1, 4)) <> "" Then
+            addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid(strResponse, 1, 4)))
+        Else
+            addLineLogWithoutNumber("-> HS : SW=" & Mid(strResponse, 1, 4))
+        End If
+    End Function
+
 End Class
