@@ -45,6 +45,12 @@ Public Class NFC01A1Tests
         Return Program.Forms.frm_X_NUCLEO_CONNECTION.txtLogDisplay.Text.TrimEnd()
     End Function
 
+    ''' <summary>A sequence ran through: no step stopped it and it closed the session.</summary>
+    Private Shared Sub Succeeded(log As String)
+        Assert.DoesNotContain("!!!", log)
+        Assert.EndsWith(Done, log)
+    End Sub
+
     ''' <summary>Datasheet tab: Update Binary of data at offset in the selected file.</summary>
     Private Shared Function Update(w As frm_X_NUCLEO_NFC01A1_UI, offset As String, data As String) As String
         w.txtOffset2Write.Text = offset
@@ -216,7 +222,7 @@ Public Class NFC01A1Tests
     Public Sub ReadCCFileFillsGrid()
         Run(Function(f) f.tabCCFile,
             Sub(w)
-                Assert.EndsWith(Done, Click(w.butReadCCfile))
+                Succeeded(Click(w.butReadCCfile))
                 Dim values = w.gridCCfile.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value).ToArray()
                 Assert.Equal({"000F", "20", "00F6", "00F6", "04", "06", "0001", "2000", "00", "00"}, values)
             End Sub)
@@ -226,7 +232,7 @@ Public Class NFC01A1Tests
     Public Sub ReadSystemFileFillsGrid()
         Run(Function(f) f.tabSYSTEMfile,
             Sub(w)
-                Assert.EndsWith(Done, Click(w.butReadSYSTEMFile))
+                Succeeded(Click(w.butReadSYSTEMFile))
                 Dim values = w.gridSYSTEMfile.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value).ToArray()
                 Assert.Equal({"0012", "01", "00", "11", "00", "01", "00", "02840001020304", "1FFF", "84"}, values)
             End Sub)
@@ -241,11 +247,11 @@ Public Class NFC01A1Tests
                 PresentI2CPassword(w, False)
                 Assert.Contains(Denied, Click(w.butWriteSYSTEMFile))
                 PresentI2CPassword(w, True)
-                Assert.EndsWith(Done, Click(w.butWriteSYSTEMFile))
+                Succeeded(Click(w.butWriteSYSTEMFile))
                 Click(w.butReadSYSTEMFile)
                 Assert.Equal("05", w.gridSYSTEMfile.Rows(2).Cells(1).Value)
                 w.txtDataWriteSYSTEMfile.Text = "00"
-                Assert.EndsWith(Done, Click(w.butWriteSYSTEMFile))
+                Succeeded(Click(w.butWriteSYSTEMFile))
             End Sub)
     End Sub
 
@@ -268,7 +274,7 @@ Public Class NFC01A1Tests
                 w.butViewNDEFfile2Write.PerformClick()
                 Assert.Contains("RECORD N°2", objRtfType4AMultiNdefRecordsEdit.Text)
                 Dim log = Click(w.butWriteMultiNdefRecords)
-                Assert.EndsWith(Done, log)
+                Succeeded(log)
                 ' The two records, MB set on the first and ME on the last, then their length.
                 Assert.Contains("(Address=0002 DATA=9101085402656E48656C6C6F510107550273742E636F6D)", log)
                 w.tabFILES.SelectedTab = w.tabReadNDEFfile
@@ -323,11 +329,11 @@ Public Class NFC01A1Tests
             Sub(w)
                 ' A 400-character text record: written and read back in 246-byte pieces.
                 Dim text = String.Concat(Enumerable.Repeat("0123456789", 40))
-                Assert.EndsWith(Done, WriteText(w, text))
+                Succeeded(WriteText(w, text))
                 w.tabFILES.SelectedTab = w.tabReadNDEFfile
                 Dim log = Click(w.butReadNDEFfile)
                 Assert.Contains("Read NDEF File @add=00F8 Nb bytes=", log)
-                Assert.EndsWith(Done, log)
+                Succeeded(log)
                 Assert.Equal("0x019A", w.txtNDEFlength.Text)
                 Assert.Contains(text, w.txtEEPROM.Text)
             End Sub)
@@ -340,7 +346,7 @@ Public Class NFC01A1Tests
                 PresentI2CPassword(w, False)
                 Assert.Contains(Denied, Click(w.butEnableVerificationRequirementOnRead))
                 PresentI2CPassword(w, True)
-                Assert.EndsWith(Done, Click(w.butEnableVerificationRequirementOnRead, w.butEnableVerificationRequirementOnWrite))
+                Succeeded(Click(w.butEnableVerificationRequirementOnRead, w.butEnableVerificationRequirementOnWrite))
                 Assert.Equal("8080", Rights(w))
                 ' Without the I2C password the file can be neither read nor written.
                 PresentI2CPassword(w, False)
@@ -348,9 +354,9 @@ Public Class NFC01A1Tests
                 w.tabFILES.SelectedTab = w.tabReadNDEFfile
                 Assert.Contains(Denied, Click(w.butReadNDEFfile))
                 PresentI2CPassword(w, True)
-                Assert.EndsWith(Done, WriteText(w, "Unlocked"))
+                Succeeded(WriteText(w, "Unlocked"))
                 w.tabFILES.SelectedTab = w.tabPasswordLock
-                Assert.EndsWith(Done, Click(w.butDisableVerificationRequirementOnRead, w.butDisableVerificationRequirementOnWrite))
+                Succeeded(Click(w.butDisableVerificationRequirementOnRead, w.butDisableVerificationRequirementOnWrite))
                 Assert.Equal("0000", Rights(w))
             End Sub, restore:=True)
     End Sub
@@ -360,14 +366,14 @@ Public Class NFC01A1Tests
         Run(Function(f) f.tabPasswordLock,
             Sub(w)
                 PresentI2CPassword(w, True)
-                Assert.EndsWith(Done, Click(w.butEnablePermanentStateOnRead, w.butEnablePermanentStateOnWrite))
+                Succeeded(Click(w.butEnablePermanentStateOnRead, w.butEnablePermanentStateOnWrite))
                 Assert.Equal("FEFF", Rights(w))
                 ' Not even the I2C password opens a permanent lock, nor can it be turned into a
                 ' password protection.
                 Assert.Contains(Denied, WriteText(w, "Locked"))
                 w.tabFILES.SelectedTab = w.tabPasswordLock
                 Assert.Contains(Denied, Click(w.butEnableVerificationRequirementOnWrite))
-                Assert.EndsWith(Done, Click(w.butDisablePermanentStateOnRead, w.butDisablePermanentStateOnWrite))
+                Succeeded(Click(w.butDisablePermanentStateOnRead, w.butDisablePermanentStateOnWrite))
                 Assert.Equal("0000", Rights(w))
             End Sub, restore:=True)
     End Sub
@@ -380,12 +386,12 @@ Public Class NFC01A1Tests
                 PresentI2CPassword(w, True)
                 w.butClickChangeI2Cpassword.PerformClick()
                 w.txtNewI2Cpassword.Text = other
-                Assert.EndsWith(Done, Click(w.butChangeI2Cpassword))
+                Succeeded(Click(w.butChangeI2Cpassword))
                 ' The old password is now refused, the new one accepted.
                 Assert.Contains("63C2 : Password incorrect (remains 2 trials)", Click(w.butChangeI2Cpassword))
                 PresentI2CPassword(w, True, other)
                 w.txtNewI2Cpassword.Text = Zeros
-                Assert.EndsWith(Done, Click(w.butChangeI2Cpassword))
+                Succeeded(Click(w.butChangeI2Cpassword))
             End Sub)
     End Sub
 
@@ -399,8 +405,8 @@ Public Class NFC01A1Tests
                 w.cboGPOconfigurationRF.SelectedIndex = 3
                 w.cboGPOconfigurationI2C.SelectedIndex = 5
                 Assert.Contains(Denied, Click(w.butWriteGPOconfiguration))
-                Assert.EndsWith(Done, WriteGpo(w, 2, 4))
-                Assert.EndsWith(Done, Click(w.butReadGPOconfiguration))
+                Succeeded(WriteGpo(w, 2, 4))
+                Succeeded(Click(w.butReadGPOconfiguration))
                 Assert.Equal("010 : WIP", w.txtGPOconfigurationRF.Text)
                 Assert.Equal("100 : Interrupt", w.txtGPOconfigurationI2C.Text)
             End Sub, restore:=True)
@@ -412,7 +418,7 @@ Public Class NFC01A1Tests
             Sub(w)
                 Assert.Contains(Denied, Click(w.butSendInterruptCommand))
                 WriteGpo(w, 1, 4)
-                Assert.EndsWith(Done, Click(w.butSendInterruptCommand))
+                Succeeded(Click(w.butSendInterruptCommand))
             End Sub, restore:=True)
     End Sub
 
@@ -422,13 +428,13 @@ Public Class NFC01A1Tests
             Sub(w)
                 WriteGpo(w, 1, 5)
                 w.rdbStateControl_SetValue.Checked = True
-                Assert.EndsWith(Done, Click(w.butManageStateControl))
+                Succeeded(Click(w.butManageStateControl))
                 w.tabFILES.SelectedTab = w.tabDatasheetCommands
                 Click(w.butReadGPOpinValue)
                 Assert.Equal("0", w.txtGPOpinValue.Text)
                 w.tabFILES.SelectedTab = w.tabGPO
                 w.rdbStateControl_ResetValue.Checked = True
-                Assert.EndsWith(Done, Click(w.butManageStateControl))
+                Succeeded(Click(w.butManageStateControl))
                 w.tabFILES.SelectedTab = w.tabDatasheetCommands
                 Click(w.butReadGPOpinValue)
                 Assert.Equal("1", w.txtGPOpinValue.Text)
