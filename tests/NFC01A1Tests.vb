@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The NFC01A1 window's jobs on the M24SR stand-in (COM4 answers as B1). The tag keeps its state
-''' from test to test, so each test puts back what it changes (passwords, access rights, GPO byte).
+''' from test to test, so each test puts back what it changes: passwords and the system file in the
+''' test itself, the access rights and GPO byte through Run's restore.
 ''' </summary>
 Public Class NFC01A1Tests
     Private Shared ReadOnly Zeros As New String("0"c, 32)
@@ -95,11 +96,12 @@ Public Class NFC01A1Tests
         Return w.txtReadAccessRights.Text & w.txtWriteAccessRights.Text
     End Function
 
+    ''' <summary>The text's characters as hex, as the NDEF records hold them.</summary>
     Private Shared Function Hex(text As String) As String
         Return String.Concat(text.Select(Function(c) AscW(c).ToString("X2")))
     End Function
 
-    ''' <summary>Write tab: clears the prepared message and adds one text record.</summary>
+    ''' <summary>Write tab: prepares a message of one text record and writes it to the tag.</summary>
     Private Shared Function WriteText(w As frm_X_NUCLEO_NFC01A1_UI, text As String) As String
         w.tabFILES.SelectedTab = w.tabWriteNDEFfile
         w.butReturnToMessagePreparation.PerformClick()
