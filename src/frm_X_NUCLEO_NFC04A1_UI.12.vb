@@ -112,7 +112,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         End If
     End Sub
 
-    Private Sub rdbVcardConfigByFile_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rdbVcardConfigByFile_CheckedChanged(sender As Object, e As EventArgs) Handles rdbVcardConfigByFile.CheckedChanged
         ' These pairs are kept mutually exclusive by hand. Unchecking the partner only re-enters
         ' its handler, which then does nothing.
         If rdbVcardConfigByFile.Checked = True Then
@@ -120,19 +120,19 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         End If
     End Sub
 
-    Private Sub rdbVcardConfigByField_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rdbVcardConfigByField_CheckedChanged(sender As Object, e As EventArgs) Handles rdbVcardConfigByField.CheckedChanged
         If rdbVcardConfigByField.Checked = True Then
             rdbVcardConfigByFile.Checked = False
         End If
     End Sub
 
-    Private Sub rdbTNF_MIME_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rdbTNF_MIME_CheckedChanged(sender As Object, e As EventArgs) Handles rdbTNF_MIME.CheckedChanged
         If rdbTNF_MIME.Checked = True Then
             rdbTNF_EXTERNAL.Checked = False
         End If
     End Sub
 
-    Private Sub rdbTNF_EXTERNAL_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rdbTNF_EXTERNAL_CheckedChanged(sender As Object, e As EventArgs) Handles rdbTNF_EXTERNAL.CheckedChanged
         If rdbTNF_EXTERNAL.Checked = True Then
             rdbTNF_MIME.Checked = False
         End If
@@ -179,7 +179,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
                 If rdbVcardConfigByFile.Checked = True Then                  ' Vcard Customisation by file selection
                     Dim strTextMessage1 As String = page_count & " bytes / " & page_count * 8 & " bits"
                     strNDEFmessageMsg = "VCARD record added"
-                    Dim vcard As String = ""
+                    Dim vcard As String = strVcardSavingVariable
                     Dim strdebug As String = ""
                     For page_counter As Long = 0 To page_count - 1
                     Next page_counter
@@ -219,6 +219,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
             Case rdbNDEFformatMIMEproprietary.Checked  ' MIME TYPE - Proprietary
                 strNDEFmessageMsg = "PROPRIETARY record added"
+                strNDEFrecord = Replace(txtBINARYmessage.Text, " ", "")
 
 
         End Select
@@ -261,7 +262,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         rtfMulti = Nothing
     End Function
 
-    Private Sub butImportVcard_Click(sender As Object, e As EventArgs)
+    Private Sub butImportVcard_Click(sender As Object, e As EventArgs) Handles butImportVcard.Click
         Dim FileBuffer() As Byte
         Dim ofdImportVcard As New System.Windows.Forms.OpenFileDialog
 
@@ -275,15 +276,16 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
                 Dim strFilename As String = OpenFileDlg.FileName
                 If Not strFilename Is Nothing Then
                     FileBuffer = My.Computer.FileSystem.ReadAllBytes(strFilename)
+                    ' The file's bytes as hex text, which the vCard record is built from.
+                    strVcardSavingVariable = ""
+                    For Each FileByte As Byte In FileBuffer
+                        strVcardSavingVariable = strVcardSavingVariable & i2hhh(FileByte, 2)
+                    Next
                 End If
             Catch ex As Exception
                 MessageBox.Show("Cannot read file from disk. Original error: " & ex.Message)
             End Try
         End If
-
-        For bytecounter As Long = 0 To 10
-            FileBuffer(bytecounter) = &H10
-        Next bytecounter
 
     End Sub
 
@@ -317,7 +319,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         txtMultiNdefRecords = ""
         ' This restores the button caption used when the message is empty; adding a record changes
         ' it to the "add another" form.
-        butAddRecordToNDEFfile.Text = "CREATE NDEF MESSAGE WITH SELECTED RECORD"""
+        butAddRecordToNDEFfile.Text = "CREATE NDEF MESSAGE WITH SELECTED RECORD"
     End Sub
 
 #End Region

@@ -217,7 +217,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             ' Extended CC file: the TLV starts after the 8-byte CC file, at 0x0008.
             lMyMemoryAddressinBytes = &H8
             lMemoryAddress = 0 'byte number to write in message
-            lLengthOfAreasToWrite = lLengthOfAreasToWrite + 1 '+1 area to write
+            lLengthOfAreasToWrite = lLengthOfAreasToWrite + 4 '+1 area (4 bytes) to write
         End If
 
         '-----------------------------------------------
@@ -226,9 +226,9 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         Do While ((lMyMemoryAddressinBytes <= lLengthOfAreasToWrite) And (lLengthOfAreasToWrite > 0))
 
-            addLineLogWithoutNumber("Write " & strMyAreaLen & " bytes from address 0x" & strMyEEPROMaddress)
             strMyEEPROMaddress = i2hhh(lMyMemoryAddressinBytes, 4)
             strMyAreaLen = "0004"
+            addLineLogWithoutNumber("Write " & strMyAreaLen & " bytes from address 0x" & strMyEEPROMaddress)
             ' lMemoryAddress counts hex characters, so each pass takes 8 characters, which is the
             ' 4 bytes named by strMyAreaLen.
             strI2Cresponse = Nucleo_ST25DV_WRITE(strMyEEPROMaddress, Mid(strFormatedNDEFmessage_8bytes, lMemoryAddress + 1, 8), strMyAreaLen)

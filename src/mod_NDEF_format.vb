@@ -2147,9 +2147,9 @@ err_strDecodeNdefMessage:
         ElseIf Mid(strABC, 1, 9) = NDEF_RTD_URI_PREFIX_telnet Then
             strPayloadField = "10"
             iLoop = 10                                          'Same lenght of prefix
-        ElseIf Mid(strABC, 1, 7) = NDEF_RTD_URI_PREFIX_imap Then
+        ElseIf Mid(strABC, 1, 5) = NDEF_RTD_URI_PREFIX_imap Then
             strPayloadField = "11"
-            iLoop = 8                                          'Same lenght of prefix
+            iLoop = 6                                          'Same lenght of prefix
         ElseIf Mid(strABC, 1, 7) = NDEF_RTD_URI_PREFIX_rtsp Then
             strPayloadField = "12"
             iLoop = 8                                          'Same lenght of prefix
@@ -2162,15 +2162,15 @@ err_strDecodeNdefMessage:
         ElseIf Mid(strABC, 1, 5) = NDEF_RTD_URI_PREFIX_sips Then
             strPayloadField = "16"
             iLoop = 6                                          'Same lenght of prefix
-        ElseIf Mid(strABC, 1, 4) = NDEF_RTD_URI_PREFIX_tftp Then
+        ElseIf Mid(strABC, 1, 5) = NDEF_RTD_URI_PREFIX_tftp Then
             strPayloadField = "17"
-            iLoop = 5                                          'Same lenght of prefix
+            iLoop = 6                                          'Same lenght of prefix
         ElseIf Mid(strABC, 1, 8) = NDEF_RTD_URI_PREFIX_btspp Then
             strPayloadField = "18"
             iLoop = 9                                          'Same lenght of prefix
-        ElseIf Mid(strABC, 1, 11) = NDEF_RTD_URI_PREFIX_btl2cap Then
+        ElseIf Mid(strABC, 1, 10) = NDEF_RTD_URI_PREFIX_btl2cap Then
             strPayloadField = "19"
-            iLoop = 12                                          'Same lenght of prefix
+            iLoop = 11                                          'Same lenght of prefix
         ElseIf Mid(strABC, 1, 9) = NDEF_RTD_URI_PREFIX_btgoep Then
             strPayloadField = "1A"
             iLoop = 10                                          'Same lenght of prefix
@@ -2192,9 +2192,9 @@ err_strDecodeNdefMessage:
         ElseIf Mid(strABC, 1, 12) = NDEF_RTD_URI_PREFIX_URN_epc_pat Then
             strPayloadField = "20"
             iLoop = 13                                          'Same lenght of prefix
-        ElseIf Mid(strABC, 1, 11) = NDEF_RTD_URI_PREFIX_URN_epc_raw Then
+        ElseIf Mid(strABC, 1, 12) = NDEF_RTD_URI_PREFIX_URN_epc_raw Then
             strPayloadField = "21"
-            iLoop = 12                                          'Same lenght of prefix
+            iLoop = 13                                          'Same lenght of prefix
         ElseIf Mid(strABC, 1, 8) = NDEF_RTD_URI_PREFIX_urn_epc Then
             strPayloadField = "22"
             iLoop = 9                                          'Same lenght of prefix
@@ -2332,9 +2332,9 @@ err_strDecodeNdefMessage:
             ElseIf Mid(strPayloadType, 1, 9) = NDEF_RTD_URI_PREFIX_telnet Then
                 strPayloadFieldURI_out = "10"
                 iLoop = 10                                          'Same lenght of prefix
-            ElseIf Mid(strPayloadType, 1, 7) = NDEF_RTD_URI_PREFIX_imap Then
+            ElseIf Mid(strPayloadType, 1, 5) = NDEF_RTD_URI_PREFIX_imap Then
                 strPayloadFieldURI_out = "11"
-                iLoop = 8                                          'Same lenght of prefix
+                iLoop = 6                                          'Same lenght of prefix
             ElseIf Mid(strPayloadType, 1, 7) = NDEF_RTD_URI_PREFIX_rtsp Then
                 strPayloadFieldURI_out = "12"
                 iLoop = 8                                          'Same lenght of prefix
@@ -2347,15 +2347,15 @@ err_strDecodeNdefMessage:
             ElseIf Mid(strPayloadType, 1, 5) = NDEF_RTD_URI_PREFIX_sips Then
                 strPayloadFieldURI_out = "16"
                 iLoop = 6                                          'Same lenght of prefix
-            ElseIf Mid(strPayloadType, 1, 4) = NDEF_RTD_URI_PREFIX_tftp Then
+            ElseIf Mid(strPayloadType, 1, 5) = NDEF_RTD_URI_PREFIX_tftp Then
                 strPayloadFieldURI_out = "17"
-                iLoop = 5                                          'Same lenght of prefix
+                iLoop = 6                                          'Same lenght of prefix
             ElseIf Mid(strPayloadType, 1, 8) = NDEF_RTD_URI_PREFIX_btspp Then
                 strPayloadFieldURI_out = "18"
                 iLoop = 9                                          'Same lenght of prefix
-            ElseIf Mid(strPayloadType, 1, 11) = NDEF_RTD_URI_PREFIX_btl2cap Then
+            ElseIf Mid(strPayloadType, 1, 10) = NDEF_RTD_URI_PREFIX_btl2cap Then
                 strPayloadFieldURI_out = "19"
-                iLoop = 12                                          'Same lenght of prefix
+                iLoop = 11                                          'Same lenght of prefix
             ElseIf Mid(strPayloadType, 1, 9) = NDEF_RTD_URI_PREFIX_btgoep Then
                 strPayloadFieldURI_out = "1A"
                 iLoop = 10                                          'Same lenght of prefix
@@ -2377,9 +2377,9 @@ err_strDecodeNdefMessage:
             ElseIf Mid(strPayloadType, 1, 12) = NDEF_RTD_URI_PREFIX_URN_epc_pat Then
                 strPayloadFieldURI_out = "20"
                 iLoop = 13                                          'Same lenght of prefix
-            ElseIf Mid(strPayloadType, 1, 11) = NDEF_RTD_URI_PREFIX_URN_epc_raw Then
+            ElseIf Mid(strPayloadType, 1, 12) = NDEF_RTD_URI_PREFIX_URN_epc_raw Then
                 strPayloadFieldURI_out = "21"
-                iLoop = 12                                          'Same lenght of prefix
+                iLoop = 13                                          'Same lenght of prefix
             ElseIf Mid(strPayloadType, 1, 8) = NDEF_RTD_URI_PREFIX_urn_epc Then
                 strPayloadFieldURI_out = "22"
                 iLoop = 9                                          'Same lenght of prefix
@@ -2524,8 +2524,8 @@ err_strDecodeNdefMessage:
 
         ' format header byte TNF + Flags
         PayloadLen = TNF_WELL_KNOWN
-        'add flags MB + ME + SR
-        PayloadLen = PayloadLen Or (FLAG_MB + FLAG_ME + FLAG_SR)
+        'add flags MB + ME, and SR when the payload length is one byte
+        PayloadLen = PayloadLen Or (FLAG_MB + FLAG_ME) Or If(Len(strPayloadLenght) = 2, FLAG_SR, 0)
         'Add the header field to NDEF messge
         strPayloadFieldAct = i2hhh(PayloadLen, 2) & strPayloadFieldAct
 
@@ -2608,9 +2608,9 @@ err_strDecodeNdefMessage:
             ElseIf Mid(strPayloadType, 1, 9) = NDEF_RTD_URI_PREFIX_telnet Then
                 strPayloadFieldURI_out = "10"
                 iLoop = 10                                          'Same lenght of prefix
-            ElseIf Mid(strPayloadType, 1, 7) = NDEF_RTD_URI_PREFIX_imap Then
+            ElseIf Mid(strPayloadType, 1, 5) = NDEF_RTD_URI_PREFIX_imap Then
                 strPayloadFieldURI_out = "11"
-                iLoop = 8                                          'Same lenght of prefix
+                iLoop = 6                                          'Same lenght of prefix
             ElseIf Mid(strPayloadType, 1, 7) = NDEF_RTD_URI_PREFIX_rtsp Then
                 strPayloadFieldURI_out = "12"
                 iLoop = 8                                          'Same lenght of prefix
@@ -2623,15 +2623,15 @@ err_strDecodeNdefMessage:
             ElseIf Mid(strPayloadType, 1, 5) = NDEF_RTD_URI_PREFIX_sips Then
                 strPayloadFieldURI_out = "16"
                 iLoop = 6                                          'Same lenght of prefix
-            ElseIf Mid(strPayloadType, 1, 4) = NDEF_RTD_URI_PREFIX_tftp Then
+            ElseIf Mid(strPayloadType, 1, 5) = NDEF_RTD_URI_PREFIX_tftp Then
                 strPayloadFieldURI_out = "17"
-                iLoop = 5                                          'Same lenght of prefix
+                iLoop = 6                                          'Same lenght of prefix
             ElseIf Mid(strPayloadType, 1, 8) = NDEF_RTD_URI_PREFIX_btspp Then
                 strPayloadFieldURI_out = "18"
                 iLoop = 9                                          'Same lenght of prefix
-            ElseIf Mid(strPayloadType, 1, 11) = NDEF_RTD_URI_PREFIX_btl2cap Then
+            ElseIf Mid(strPayloadType, 1, 10) = NDEF_RTD_URI_PREFIX_btl2cap Then
                 strPayloadFieldURI_out = "19"
-                iLoop = 12                                          'Same lenght of prefix
+                iLoop = 11                                          'Same lenght of prefix
             ElseIf Mid(strPayloadType, 1, 9) = NDEF_RTD_URI_PREFIX_btgoep Then
                 strPayloadFieldURI_out = "1A"
                 iLoop = 10                                          'Same lenght of prefix
@@ -2653,9 +2653,9 @@ err_strDecodeNdefMessage:
             ElseIf Mid(strPayloadType, 1, 12) = NDEF_RTD_URI_PREFIX_URN_epc_pat Then
                 strPayloadFieldURI_out = "20"
                 iLoop = 13                                          'Same lenght of prefix
-            ElseIf Mid(strPayloadType, 1, 11) = NDEF_RTD_URI_PREFIX_URN_epc_raw Then
+            ElseIf Mid(strPayloadType, 1, 12) = NDEF_RTD_URI_PREFIX_URN_epc_raw Then
                 strPayloadFieldURI_out = "21"
-                iLoop = 12                                          'Same lenght of prefix
+                iLoop = 13                                          'Same lenght of prefix
             ElseIf Mid(strPayloadType, 1, 8) = NDEF_RTD_URI_PREFIX_urn_epc Then
                 strPayloadFieldURI_out = "22"
                 iLoop = 9                                          'Same lenght of prefix
@@ -2804,8 +2804,8 @@ err_strDecodeNdefMessage:
 
         ' format header byte TNF + Flags
         PayloadLen = TNF_WELL_KNOWN
-        'add flags MB + ME + SR
-        PayloadLen = PayloadLen Or (FLAG_MB + FLAG_ME + FLAG_SR)
+        'add flags MB + ME, and SR when the payload length is one byte
+        PayloadLen = PayloadLen Or (FLAG_MB + FLAG_ME) Or If(Len(strPayloadLenght) = 2, FLAG_SR, 0)
         'Add the header field to NDEF messge
         strPayloadFieldAct = i2hhh(PayloadLen, 2) & strPayloadFieldAct
 
@@ -2900,8 +2900,8 @@ err_strDecodeNdefMessage:
             strVcardContact = strVcardContact & "N;LANGUAGE=en-us:" & strVcardName & ";" & strVcardFirstName & vbCrLf
         End If
         'Insert FormatedName(Title + FirstName + LastName)
-        If Len(strVcardFormatedName) > 0 Or Len(strVcardFirstName) > 0 Or Len(strVcardName) > 0 Then
-            strVcardContact = strVcardContact & "FN:" & strVcardFormatedName & " " & strVcardFirstName & " " & strVcardName & " " & vbCrLf
+        If Len(strVcardTitle) > 0 Or Len(strVcardFirstName) > 0 Or Len(strVcardName) > 0 Then
+            strVcardContact = strVcardContact & "FN:" & strVcardTitle & " " & strVcardFirstName & " " & strVcardName & " " & vbCrLf
         End If
         'Insert Organisation
         If Len(strVcardOrganisation) > 0 Then
