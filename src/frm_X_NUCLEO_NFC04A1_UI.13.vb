@@ -195,7 +195,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             ' The result is a byte count: 8 hex characters make one 4-byte block. Example: a
             ' 5-byte message gives 0300 plus 10 characters plus FE, which is 16 characters and so
             ' 8 bytes.
-            lLengthOfAreasToWrite = CLng(Len(strFormatedNDEFmessage_8bytes)) \ 8 * 4
+            lLengthOfAreasToWrite = (CLng(Len(strFormatedNDEFmessage_8bytes)) \ 8) * 4
         Else 'add bytes... to have a modulo 8 length
             lLengthOfAreasToWrite = (CLng(Len(strFormatedNDEFmessage_8bytes)) \ 8 + 1) * 4
             ' Appends "0" until the length is a multiple of 8 hex characters. Example: 18
