@@ -195,7 +195,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             ' The result is a byte count: 8 hex characters make one 4-byte block. Example: a
             ' 5-byte message gives 0300 plus 10 characters plus FE, which is 16 characters and so
             ' 8 bytes.
-            lLengthOfAreasToWrite = CLng(Len(strFormatedNDEFmessage_8bytes)) \ 8 * 4
+            lLengthOfAreasToWrite = (CLng(Len(strFormatedNDEFmessage_8bytes)) \ 8) * 4
         Else 'add bytes... to have a modulo 8 length
             lLengthOfAreasToWrite = (CLng(Len(strFormatedNDEFmessage_8bytes)) \ 8 + 1) * 4
             ' Appends "0" until the length is a multiple of 8 hex characters. Example: 18
@@ -217,7 +217,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             ' Extended CC file: the TLV starts after the 8-byte CC file, at 0x0008.
             lMyMemoryAddressinBytes = &H8
             lMemoryAddress = 0 'byte number to write in message
-            lLengthOfAreasToWrite = lLengthOfAreasToWrite + 1 '+1 area to write
+            lLengthOfAreasToWrite = lLengthOfAreasToWrite + 4 '+1 area (4 bytes) to write
         End If
 
         '-----------------------------------------------
@@ -226,9 +226,9 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         Do While ((lMyMemoryAddressinBytes <= lLengthOfAreasToWrite) And (lLengthOfAreasToWrite > 0))
 
-            addLineLogWithoutNumber("Write " & strMyAreaLen & " bytes from address 0x" & strMyEEPROMaddress)
             strMyEEPROMaddress = i2hhh(lMyMemoryAddressinBytes, 4)
             strMyAreaLen = "0004"
+            addLineLogWithoutNumber("Write " & strMyAreaLen & " bytes from address 0x" & strMyEEPROMaddress)
             ' lMemoryAddress counts hex characters, so each pass takes 8 characters, which is the
             ' 4 bytes named by strMyAreaLen.
             strI2Cresponse = Nucleo_ST25DV_WRITE(strMyEEPROMaddress, Mid(strFormatedNDEFmessage_8bytes, lMemoryAddress + 1, 8), strMyAreaLen)
