@@ -402,11 +402,12 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         End If
     End Sub
     ''' <summary>
-    ''' Same fill as mskFillPage_TextChanged, but gated only on the text differing from "__". It
-    ''' does not require a completed mask, so it also runs when a single digit has been entered.
+    ''' Same fill as mskFillPage_TextChanged, but gated only on the text not being empty (an empty
+    ''' fill box reads back as ""). It does not require a completed mask, so it also runs when a
+    ''' single digit has been entered.
     ''' </summary>
     Private Sub mskFillPage_LostFocus(sender As Object, e As EventArgs) Handles mskFillEEPROM.LostFocus
-        If mskFillEEPROM.Text <> "__" Then
+        If mskFillEEPROM.Text <> "" Then
             Dim intBytesNumber As Long = CLng(cboEEPROMwriteBytesNumber.Text)
             Dim intRowNumber As Long = (intBytesNumber - 1) \ gMemoryOrganisation
             Dim intByteNumber As Long = (intBytesNumber - 1) Mod gMemoryOrganisation

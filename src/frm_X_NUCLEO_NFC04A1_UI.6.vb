@@ -438,7 +438,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' </summary>
     Private Sub mskFillFTM_LostFocus(sender As Object, e As EventArgs) Handles mskFillFTM.LostFocus
 
-        If mskFillFTM.Text = "__" Then
+        If mskFillFTM.Text = "" Then
             Exit Sub
         End If
 

@@ -115,10 +115,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     End Sub
 
     Private Sub mskFillPASSWORD_LostFocus(sender As Object, e As EventArgs) Handles mskFillPASSWORD.LostFocus
-        ' Unlike the TextChanged handler, this fills on any text other than "__", so a partly
-        ' typed byte is repeated too. "__" is the same placeholder the write panels' fill
-        ' boxes are reset to.
-        If mskFillPASSWORD.Text <> "__" Then
+        ' Unlike the TextChanged handler, this fills on any non-empty text, so a partly typed
+        ' byte is repeated too. The "__" the write panels' fill boxes are reset to reads back
+        ' as "".
+        If mskFillPASSWORD.Text <> "" Then
             Dim OctetsAEcrire As Long = 8
             Dim NbGrandesLignes As Long = (OctetsAEcrire - 1) \ gMemoryOrganisation
             Dim NbPetitesLignes As Long = (OctetsAEcrire - 1) Mod gMemoryOrganisation

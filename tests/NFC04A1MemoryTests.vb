@@ -121,6 +121,9 @@ Public Class NFC04A1MemoryTests
                    Dim w = Open(Function(f) f.tabEEPROM)
                    w.cboEEPROMwriteBytesNumber.Text = "3"
                    w.butDisplayWriteEEPROM.PerformClick()
+                   Dim typed = w.PWDataEEPROM_0.Text
+                   Raise(w.mskFillEEPROM, "OnLostFocus", EventArgs.Empty)
+                   Assert.Equal(typed, w.PWDataEEPROM_0.Text)
                    w.mskFillEEPROM.Text = "7"
                    Raise(w.mskFillEEPROM, "OnLostFocus", EventArgs.Empty)
                    Assert.StartsWith("7", w.PWDataEEPROM_0.Text)
