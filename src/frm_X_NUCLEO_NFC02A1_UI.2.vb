@@ -310,7 +310,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
 
     End Sub
 
-    Private Sub butTargetedDeviceAddE2_Click(sender As Object, e As EventArgs)
+    Private Sub butTargetedDeviceAddE2_Click(sender As Object, e As EventArgs) Handles butTargetedDeviceAddE2.Click
         ' Any text other than "0", including an empty string, becomes "0".
         If butTargetedDeviceAddE2.Text = "0" Then
             butTargetedDeviceAddE2.Text = "1"
@@ -319,7 +319,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         End If
     End Sub
 
-    Private Sub butTargetedDeviceAddE1_Click(sender As Object, e As EventArgs)
+    Private Sub butTargetedDeviceAddE1_Click(sender As Object, e As EventArgs) Handles butTargetedDeviceAddE1.Click
         If butTargetedDeviceAddE1.Text = "0" Then
             butTargetedDeviceAddE1.Text = "1"
         Else
@@ -327,7 +327,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         End If
     End Sub
 
-    Private Sub butTargetedDeviceAddE0_Click(sender As Object, e As EventArgs)
+    Private Sub butTargetedDeviceAddE0_Click(sender As Object, e As EventArgs) Handles butTargetedDeviceAddE0.Click
         If butTargetedDeviceAddE0.Text = "0" Then
             butTargetedDeviceAddE0.Text = "1"
         Else

@@ -651,6 +651,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         Me.CCFileIndex.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         Me.CCFileIndex.HeaderText = "Name"
         Me.CCFileIndex.Name = "CCFileIndex"
+        Me.CCFileIndex.Width = 100
         '
         'CCFileData
         '
@@ -952,6 +953,7 @@ Partial Class frm_X_NUCLEO_NFC04A1_UI
         Me.DataGridViewTextBoxColumn3.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         Me.DataGridViewTextBoxColumn3.HeaderText = "Name"
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.Width = 100
         '
         'DataGridViewTextBoxColumn4
         '

@@ -213,4 +213,19 @@ Public Class NFC02A1Tests
                    Assert.Equal({"07FF", "03", "26", "E002264554637281", "12", "01", "02", "03"}, Column(w.gridStaticOTP))
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub DeviceSelectButtonsToggleBetweenZeroAndOne()
+        Ui.Run(Sub()
+                   Dim w = Open()
+                   w.tabAREAs.SelectedTab = w.TabConfiguration
+                   For Each b In {w.butTargetedDeviceAddE2, w.butTargetedDeviceAddE1, w.butTargetedDeviceAddE0}
+                       Dim before = b.Text
+                       b.PerformClick()
+                       Assert.Equal(If(before = "0", "1", "0"), b.Text)
+                       b.PerformClick()
+                       Assert.Equal(before, b.Text)
+                   Next
+               End Sub)
+    End Sub
 End Class
