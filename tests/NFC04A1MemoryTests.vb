@@ -9,7 +9,7 @@ Public Class NFC04A1MemoryTests
     ''' <summary>
     ''' Connects, initialises the I2C driver and opens a fresh NFC04A1 window on tab.
     ''' </summary>
-    Private Shared Function Open(tab As Func(Of frm_X_NUCLEO_NFC04A1_UI, TabPage)) As frm_X_NUCLEO_NFC04A1_UI
+    Friend Shared Function Open(tab As Func(Of frm_X_NUCLEO_NFC04A1_UI, TabPage)) As frm_X_NUCLEO_NFC04A1_UI
         Program.Forms.frm_X_NUCLEO_NFC04A1_UI.Close()
         Dim connection = Ui.Connect("COM3")
         connection.butInitDriverI2C.PerformClick()

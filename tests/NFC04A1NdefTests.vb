@@ -5,17 +5,12 @@
 Public Class NFC04A1NdefTests
 
     ''' <summary>
-    ''' From the program's start: connect COM3, init the I2C driver, open a fresh NFC04A1 window
-    ''' (its Load points the shared NDEF edit box at its own, which an NFC01A1 window loaded since
-    ''' has taken), empty the prepared message and show the compose tab.
+    ''' From the program's start, a fresh NFC04A1 window (its Load points the shared NDEF edit box at
+    ''' its own, which an NFC01A1 window loaded since has taken): empty the prepared message and
+    ''' show the compose tab.
     ''' </summary>
     Private Shared Function Window() As frm_X_NUCLEO_NFC04A1_UI
-        Program.Forms.frm_X_NUCLEO_NFC04A1_UI.Close()
-        Dim connection = Ui.Connect("COM3")
-        connection.butInitDriverI2C.PerformClick()
-        connection.butShowX_NUCLEO_NFC04A1_UI.PerformClick()
-        Dim win = Program.Forms.frm_X_NUCLEO_NFC04A1_UI
-        win.tabAREAs.SelectedTab = win.tabWriteNDEFfile
+        Dim win = NFC04A1MemoryTests.Open(Function(w) w.tabWriteNDEFfile)
         win.butClearNDEFMessage.PerformClick()
         win.tabAREAs.SelectedTab = win.tabPrepareNDEFfile
         Return win
