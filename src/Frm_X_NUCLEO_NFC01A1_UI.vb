@@ -527,6 +527,7 @@ ExitLine:
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(FullFrame, 9)
         Else
             MsgBox("There are no Com Ports detected!")
+            Return ""
         End If
 
         GetSession = Replace(frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text, " ", "")
@@ -589,6 +590,7 @@ ExitLine:
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(FullFrame, 9)
         Else
             MsgBox("There are no Com Ports detected!")
+            Return ""
         End If
 
         KillSession = Replace(frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text, " ", "")
