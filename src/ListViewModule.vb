@@ -23,6 +23,7 @@ Module ListViewModule
                 DisplayReading(tabbufferListView(indexDisplay).bufferlistview, adrDisplay, BULKDATASIZE, ListView)
                 buffDisplay = buffDisplay - BULKDATASIZE
                 adrDisplay = adrDisplay + BULKDATASIZE
+                If buffDisplay = 0 Then finishDisplay = True
             Else
                 ' A remainder shorter than a block is the last piece and ends the display.
                 DisplayReading(tabbufferListView(indexDisplay).bufferlistview, adrDisplay, buffDisplay, ListView)
@@ -31,7 +32,7 @@ Module ListViewModule
 
             End If
             indexDisplay = indexDisplay + 1
-            If count2 = LIMITBULKDISPLAY Then
+            If count2 <= 1 Then
                 Exit While
             Else
                 count2 = count2 - 1
@@ -62,6 +63,7 @@ Module ListViewModule
                 DisplayReading(tabbufferListView(indexDisplay).bufferlistview, adrDisplay, BULKDATASIZE, ListView)
                 buffDisplay = buffDisplay - BULKDATASIZE
                 adrDisplay = adrDisplay + BULKDATASIZE
+                If buffDisplay = 0 Then finishDisplay = True
             Else
                 DisplayReading(tabbufferListView(indexDisplay).bufferlistview, adrDisplay, buffDisplay, ListView)
                 buffDisplay = 0
@@ -69,7 +71,7 @@ Module ListViewModule
 
             End If
             indexDisplay = indexDisplay + 1
-            If count2 = LIMITBULKDISPLAY Then
+            If count2 <= 1 Then
                 Exit While
             Else
                 count2 = count2 - 1
