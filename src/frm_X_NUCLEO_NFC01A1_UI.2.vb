@@ -98,6 +98,7 @@ Quit:
             ' Wait Response and store it in the Reponse Text Box
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 9)
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -255,6 +256,7 @@ Quit:
             ' Wait Response and store it in the Reponse Text Box
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 9)
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -486,6 +488,7 @@ Quit:
             ' Wait Response and store it in the Reponse Text Box
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 9)
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
