@@ -78,11 +78,12 @@ L2:
             ' Shown when _NucleoBoard is False. No frame is sent, and the response box keeps its
             ' previous text.
             MsgBox("There are no Com Ports detected!")
+            Verify = ""
+            Exit Function
         End If
 
-        ' This runs on both branches, so without a board the result is whatever text the last
-        ' exchange left in the box. Spaces are removed so the caller can read the status word from
-        ' the first four characters.
+        ' This runs only after an exchange, so the result is the reply just received. Spaces are
+        ' removed so the caller can read the status word from the first four characters.
         Verify = Replace(frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text, " ", "")
 
     End Function
@@ -180,7 +181,7 @@ L2:
                 Call addLineLogWithoutNumber("OK : SW=9000")
             Case Else
                 If strReturnCodeAnalysis(Mid(strResponse, 1, 4)) <> "" Then
-                    Call addLineLogWithoutNumber("HS : SW" & strReturnCodeAnalysis(Mid(strResponse, 1, 4)))
+                    Call addLineLogWithoutNumber("HS : SW=" & strReturnCodeAnalysis(Mid(strResponse, 1, 4)))
                     GoTo L0
                 Else
                     Call addLineLogWithoutNumber("HS : SW=" & Mid(strResponse, 1, 4))
