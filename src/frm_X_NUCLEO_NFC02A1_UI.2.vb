@@ -58,11 +58,11 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
             .Add("MemSize", "0014-0015", "")
             .Add("Bck size", "0016", "")
             .Add("ICRef", "0017", "")
-            .Add("UID", "0018-001B", "")
-            .Add("REV", "001C", "")
-            .Add("STR0", "001D", "")
-            .Add("STR1", "001E", "")
-            .Add("STR2", "001F", "")
+            .Add("UID", "0018-001F", "")
+            .Add("REV", "0020", "")
+            .Add("STR0", "0021", "")
+            .Add("STR1", "0022", "")
+            .Add("STR2", "0023", "")
 
         End With
 
