@@ -504,87 +504,95 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
     End Sub
 
     ''' <summary>
-    ''' A key passes only if its code, taken as a character after "&amp;h", parses as a hex number,
+    ''' A key passes only if its code, taken as a character after "&amp;h" (a keypad digit taken as
+    ''' the same digit on the main row), parses as a hex number,
     ''' since IsNumeric accepts "&amp;h" hex literals. KeyCode names the key, not the typed
     ''' character, so a and A both give "A", and the mask's '&gt;' upper-cases the result.
     ''' SuppressKeyPress stops the KeyPress, so the mask never sees a rejected key. Keys with no hex
     ''' character, Backspace included, are suppressed.
     ''' </summary>
     Private Sub mskFillPage_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mskFillPage.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
+
+    Private Shared Function HexKeyChar(ByVal k As System.Windows.Forms.Keys) As Char
+        If k >= System.Windows.Forms.Keys.NumPad0 AndAlso k <= System.Windows.Forms.Keys.NumPad9 Then
+            Return Chr(CInt(k) - CInt(System.Windows.Forms.Keys.NumPad0) + CInt(System.Windows.Forms.Keys.D0))
+        End If
+        Return Chr(CInt(k))
+    End Function
 
     ''' <summary>
     ''' This is the same hex-only filter as mskFillPage's. Each page box has its own copy, so any
     ''' change to the rule must be made in all seventeen handlers.
     ''' </summary>
     Private Sub PWData_0_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_0.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_1.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_2.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_3_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_3.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_4_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_4.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_5_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_5.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
 
     End Sub
 
     Private Sub PWData_6_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_6.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
 
     End Sub
 
     Private Sub PWData_7_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_7.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
 
     End Sub
 
     Private Sub PWData_8_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_8.KeyDown
 
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
 
     End Sub
 
     Private Sub PWData_9_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_9.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_10_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_10.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_11_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_11.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_12_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_12.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_13_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_13.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_14_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_14.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
     Private Sub PWData_15_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWData_15.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then e.SuppressKeyPress = True
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
 #End Region
