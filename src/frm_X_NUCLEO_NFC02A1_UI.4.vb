@@ -84,11 +84,23 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
 
         ' Both address boxes are parsed as hex. The range includes both ends, so 0x0010 to 0x001F
         ' gives 16 bytes.
-        lngAddressLow = CLng("&h" & txtEEPROMreadAddressLow.Text)
-        lngAddressHigh = CLng("&h" & txtEEPROMreadAddressHigh.Text)
+        Dim addressesValid As Boolean = True
+        Try
+            lngAddressLow = CLng("&h" & txtEEPROMreadAddressLow.Text)
+            lngAddressHigh = CLng("&h" & txtEEPROMreadAddressHigh.Text)
+        Catch ex As Exception
+            addressesValid = False
+        End Try
         ' High must not be below low. A zero or negative count cannot be read, and a negative Long
         ' will not convert to the UInt32 parameter.
         lngNbBytes = lngAddressHigh - lngAddressLow + 1
+        If Not addressesValid OrElse lngNbBytes < 1 Then
+            For Each ctl In Controls
+                ctl.Enabled = True
+            Next
+            MsgBox("Invalid address range")
+            Exit Sub
+        End If
         ST25DV_read(&HA6, lngAddressLow, lngNbBytes)
         firstadress = lngAddressLow
         finishDisplay = True
@@ -197,7 +209,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         Dim tabString() As String
         ' Keeps two digits after the point without rounding. For example, 1.23789 s is logged as
         ' "1.23 s".
-        tabString = timeSec.ToString.Split(".")
+        tabString = timeSec.ToString("0.000000", System.Globalization.CultureInfo.InvariantCulture).Split(".")
         LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0).ToString + "." + Mid(tabString(1), 1, 2) + " s")
     End Sub
 
@@ -353,7 +365,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
 
         timeSec = countermicro(stopcount)
         Dim tabString() As String
-        tabString = timeSec.ToString.Split(".")
+        tabString = timeSec.ToString("0.000000", System.Globalization.CultureInfo.InvariantCulture).Split(".")
         LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0).ToString + "." + Mid(tabString(1), 1, 2) + " s")
 
         For Each ctl In Controls
@@ -440,7 +452,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
 
         timeSec = countermicro(stopcount)
         Dim tabString() As String
-        tabString = timeSec.ToString.Split(".")
+        tabString = timeSec.ToString("0.000000", System.Globalization.CultureInfo.InvariantCulture).Split(".")
         LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0).ToString + "." + Mid(tabString(1), 1, 2) + " s")
 
         For Each Control In Controls
@@ -459,8 +471,15 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
             Control.Enabled() = False
         Next
 
-        lngAddressLow = CLng("&h" & txtREGISTERSreadAddressLow.Text)
+        lngAddressLow = If(IsNumeric("&h" & txtREGISTERSreadAddressLow.Text), CLng("&h" & txtREGISTERSreadAddressLow.Text), 0)
         lngNbBytes = 1
+        If lngAddressLow < &H2002 OrElse lngAddressLow > &H2007 Then
+            For Each Control In Controls
+                Control.Enabled() = True
+            Next
+            MsgBox("Invalid register address")
+            Exit Sub
+        End If
 
         ' The grid row is the address minus 0x2002, so the address must lie between 0x2002 and
         ' 0x2007, or the row index is out of range.
@@ -489,7 +508,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
 
         timeSec = countermicro(stopcount)
         Dim tabString() As String
-        tabString = timeSec.ToString.Split(".")
+        tabString = timeSec.ToString("0.000000", System.Globalization.CultureInfo.InvariantCulture).Split(".")
         LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0).ToString + "." + Mid(tabString(1), 1, 2) + " s")
 
         For Each Control In Controls
@@ -577,7 +596,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
 
         timeSec = countermicro(stopcount)
         Dim tabString() As String
-        tabString = timeSec.ToString.Split(".")
+        tabString = timeSec.ToString("0.000000", System.Globalization.CultureInfo.InvariantCulture).Split(".")
         LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0).ToString + "." + Mid(tabString(1), 1, 2) + " s")
 
         For Each Control In Controls
