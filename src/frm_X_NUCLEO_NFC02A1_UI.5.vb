@@ -91,6 +91,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         For Each ctrl As Control In Me.Controls
             ctrl.Enabled = False
         Next
+        Try
 
         ' The hex text is joined with "&h" and converted to Long. Empty or non-hex text makes the
         ' conversion throw. Example: "0000" to "00FF" gives nb = 256.
@@ -106,9 +107,11 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         finishDisplay = True
         displayResults(ListViewRAM, nb)
 
+        Finally
         For Each ctrl As Control In Me.Controls
             ctrl.Enabled = True
         Next
+        End Try
     End Sub
 
 
