@@ -249,6 +249,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             controle.Enabled = False
         Next
 
+        Try
         countermicro(startcount)
         '----------------------------------------------------------------------------------------
         registeraddress_i = CLng("&h" & txtStaticREGISTERaddress.Text)
@@ -285,10 +286,12 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             timeascii = countermicro(stopcount)
             decoup = timeascii.ToString.Split(".")
         End If
+        Finally
         '----------------------------------------------------------------------------------------
         For Each controle In Me.Controls
             controle.Enabled = True
         Next
+        End Try
     End Sub
 
     '***************************************************************************************
