@@ -188,15 +188,15 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         butCancelPresentWritePASSWORD.Enabled = True
         PWDataPASSWORD_0.Enabled = True
 
-        butWritePASSWORD.Visible = True
         panPresentWriteDataPASSWORD.Visible = True
         butPresentPASSWORD.Visible = True
         butCancelPresentWritePASSWORD.Visible = True
 
-        ' The mask field is reset before PASSWORDPresentWriteMask runs. Focus is set last, once
-        ' the field is enabled.
+        ' The mask field is reset before PASSWORDPresentWriteMask runs. That shows the write button,
+        ' which present mode then hides. Focus is set last, once the field is enabled.
         mskFillPASSWORD.Text = "__"
         PASSWORDPresentWriteMask()
+        butWritePASSWORD.Visible = False
         PWDataPASSWORD_0.Focus()
 
     End Sub
