@@ -3,15 +3,15 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
     ''' <summary>
     ''' An empty box matches Nothing in a VB string comparison, so a cleared box falls back to
-    ''' "0000". Any other text is parsed as hex through the "&amp;h" prefix and rewritten through
-    ''' i2hhh at width 4.
+    ''' "0000", as does text that is not hex. Any other text is parsed as hex through the "&amp;h"
+    ''' prefix and rewritten through i2hhh at width 4.
     ''' </summary>
     Private Sub txtEEPROMwriteAddressLow_LostFocus(sender As System.Object, e As System.EventArgs) Handles txtEEPROMwriteAddressLow.LostFocus
         Dim stringValue As String
         Dim byteValue As Byte
         Dim longValue As Long
         stringValue = txtEEPROMwriteAddressLow.Text
-        If stringValue = Nothing Then
+        If stringValue = Nothing OrElse Not IsNumeric("&h" & stringValue) Then
             txtEEPROMwriteAddressLow.Text = "0000"
             Exit Sub
         End If
@@ -49,7 +49,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         Dim byteValue As Byte
         Dim longValue As Long
         stringValue = txtEEPROMwriteAddressHigh.Text
-        If stringValue = Nothing Then
+        If stringValue = Nothing OrElse Not IsNumeric("&h" & stringValue) Then
             txtEEPROMwriteAddressHigh.Text = "1FFF"
             Exit Sub
         End If
@@ -79,7 +79,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         Dim byteValue As Byte
         Dim longValue As Long
         stringValue = txtFTMaddressLow.Text
-        If stringValue = Nothing Then
+        If stringValue = Nothing OrElse Not IsNumeric("&h" & stringValue) Then
             txtFTMaddressLow.Text = "1FFF"
             Exit Sub
         End If
@@ -106,7 +106,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         Dim byteValue As Byte
         Dim longValue As Long
         stringValue = txtFTMaddressHigh.Text
-        If stringValue = Nothing Then
+        If stringValue = Nothing OrElse Not IsNumeric("&h" & stringValue) Then
             txtFTMaddressHigh.Text = "1FFF"
             Exit Sub
         End If
@@ -136,7 +136,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         Dim byteValue As Byte
         Dim longValue As Long
         stringValue = txtDynamicREGISTERSaddress.Text
-        If stringValue = Nothing Then
+        If stringValue = Nothing OrElse Not IsNumeric("&h" & stringValue) Then
             txtDynamicREGISTERSaddress.Text = "2002"
             Exit Sub
         End If
@@ -166,7 +166,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         Dim byteValue As Byte
         Dim longValue As Long
         stringValue = txtDynamicREGISTERdataWrite.Text
-        If stringValue = Nothing Then
+        If stringValue = Nothing OrElse Not IsNumeric("&h" & stringValue) Then
             txtDynamicREGISTERdataWrite.Text = "00"
             Exit Sub
         End If
@@ -193,7 +193,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         Dim byteValue As Byte
         Dim longValue As Long
         stringValue = txtStaticREGISTERaddress.Text
-        If stringValue = Nothing Then
+        If stringValue = Nothing OrElse Not IsNumeric("&h" & stringValue) Then
             txtStaticREGISTERaddress.Text = "0000"
             Exit Sub
         End If
@@ -223,7 +223,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         Dim byteValue As Byte
         Dim longValue As Long
         stringValue = txtStaticREGISTERdataWrite.Text
-        If stringValue = Nothing Then
+        If stringValue = Nothing OrElse Not IsNumeric("&h" & stringValue) Then
             txtStaticREGISTERdataWrite.Text = "00"
             Exit Sub
         End If
@@ -304,9 +304,14 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         Dim registeraddress As Long = 8198  'value in decimal for I2C protocol 
         ' Byte count for the write: one byte.
         Dim DataWrite As Long = 1
-        ' This box has no hex key filter or LostFocus rewrite, so its text goes to the write
-        ' exactly as typed.
+        ' This box has no hex key filter or LostFocus rewrite, so its text is checked and
+        ' padded to two hex digits here before the write.
         Dim txtDynamicRegister_DataWrite As String = txtMBdynRegData.Text
+        If txtDynamicRegister_DataWrite.Length = 0 OrElse txtDynamicRegister_DataWrite.Length > 2 OrElse Not IsNumeric("&h" & txtDynamicRegister_DataWrite) Then
+            Beep()
+            Exit Sub
+        End If
+        txtDynamicRegister_DataWrite = i2hhh(CLng("&h" & txtDynamicRegister_DataWrite), 2)
         Dim txtDynamicRegister_DataWritecount As String = i2hhh(DataWrite, 4)
         Dim txtDynamicRegister_DynamicRegisteraddress As String
         txtDynamicRegister_DynamicRegisteraddress = i2hhh(registeraddress, 4)
