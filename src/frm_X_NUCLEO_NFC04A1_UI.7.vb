@@ -246,6 +246,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         For Each ctl In Me.Controls
             ctl.Enabled = False
         Next
+        Try
         ' The text boxes hold bare hex digits, and the "&h" prefix lets CLng parse them.
         ' Non-hex text throws, and high must not be below low.
         Dim lngAddressLow As Long = CLng("&h" + txtEEPROMreadAddressLow.Text)
@@ -276,9 +277,11 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         Else
             lstReadEEPROMView.Visible = False
         End If
+        Finally
         For Each ctl In Me.Controls
             ctl.Enabled = True
         Next
+        End Try
     End Sub
 
 
@@ -287,6 +290,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         For Each ctl In Me.Controls
             ctl.Enabled = False
         Next
+        Try
         Dim lngAddressLow As Long = CLng("&h" + txtFTMaddressLow.Text)
         Dim lngAddressHigh As Long = CLng("&h" + txtFTMaddressHigh.Text)
         Dim lngNbBytes2Read As Long = (lngAddressHigh - lngAddressLow) + 1
@@ -313,11 +317,13 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
                 Next
             End If
         Else
-            lstReadFTMView.Visible = True
+            lstReadFTMView.Visible = False
         End If
+        Finally
         For Each ctl In Me.Controls
             ctl.Enabled = True
         Next
+        End Try
     End Sub
 
     Private Sub butFTMlengthread_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butFTMlengthread.Click
