@@ -169,6 +169,7 @@ FIN:
 
     Private Sub butDynamicREGISTERSread_Click(sender As Object, e As EventArgs) Handles butDynamicREGISTERSread.Click
 
+        On Error GoTo FIN
         Dim ctl As Control
         For Each ctl In Me.Controls
             ctl.Enabled = False
@@ -227,6 +228,7 @@ FIN:
 
         End If
 
+FIN:
         Dim ctk As Control
         For Each ctk In Me.Controls
             ctk.Enabled = True
