@@ -30,6 +30,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         Else
             ' Without a board nothing goes over the serial link and only this message is shown.
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -55,6 +56,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
 
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -79,6 +81,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
 
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -103,6 +106,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
 
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -127,6 +131,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
 
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -151,6 +156,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
 
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -176,6 +182,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
 
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -199,6 +206,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
 
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
