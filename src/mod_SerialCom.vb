@@ -42,7 +42,7 @@ Module mod_SerialCom
         End With
 
 
-        If SerialPort.GetPortNames Is Nothing Then
+        If SerialPort.GetPortNames.Length = 0 Then
             MsgBox(("There are no Com Ports detected!"))
         End If
 
@@ -256,6 +256,7 @@ Module mod_SerialCom
             addLineLogWithoutNumber("Reader Timeout. Please verify USB communication")
             _serialPort.DiscardOutBuffer()
             _serialPort.DiscardInBuffer()
+            Return 0
         ElseIf (_serialPort.BytesToRead <> nbyte) Then
 
             serialread(bufferReadData, 0, nbyte)
@@ -272,9 +273,8 @@ Module mod_SerialCom
             _serialPort.DiscardInBuffer()
         End If
 
-        ' Returns the index of the last expected byte, not a count, and returns it whether or not
-        ' the read worked. With nbyte = 7 it returns 6, so callers read index 6 as EOF and index 5
-        ' as checksum.
+        ' Returns the index of the last expected byte, not a count, or 0 when nothing arrived. With
+        ' nbyte = 7 it returns 6, so callers read index 6 as EOF and index 5 as checksum.
         Return nbyte - 1
 
     End Function
@@ -338,7 +338,7 @@ Module mod_SerialCom
 
         ' The loop keeps appending until the last stored byte is the F0 end byte, with at most
         ' three reads in total, to collect a frame that arrives in pieces.
-        While (bufferReadData(intCorrectedByteAmount - 1) <> &HF0 And lngLoopNumber < 3)
+        While ((intCorrectedByteAmount = 0 OrElse bufferReadData(intCorrectedByteAmount - 1) <> &HF0) And lngLoopNumber < 3)
 
             TimeOutString = ""
             Timeout = New Stopwatch
