@@ -363,11 +363,12 @@ Error_Exit:
             Dim strFirmwareCmd As String = txtFrameRequestPCDevAdd.Text & txtFrameRequestMicroDevAdd.Text & txtFrameRequestCMD.Text & txtFrameRequestDATALEN.Text & txtFrameRequestData.Text
             txtFrameResponseData.Text = SerialSendReceiveData(strFirmwareCmd, &H7UI)
         Else
+            txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
-        ' When no board is connected, the function shows the message and returns the existing
-        ' response text unchanged. Callers must not treat that text as a fresh reply. Spaces are
-        ' stripped so the text is contiguous hex pairs for the two-character decoding loops.
+        ' When no board is connected, the function shows the message and returns an empty reply.
+        ' Spaces are stripped so the text is contiguous hex pairs for the two-character decoding
+        ' loops.
         Return Replace(txtFrameResponseData.Text, " ", "")
     End Function
 
@@ -380,6 +381,7 @@ Error_Exit:
             Dim strFirmwareCmd As String = txtFrameRequestPCDevAdd.Text & txtFrameRequestMicroDevAdd.Text & txtFrameRequestCMD.Text & txtFrameRequestDATALEN.Text & txtFrameRequestData.Text
             txtFrameResponseData.Text = SerialSendReceiveData(strFirmwareCmd, &H7UI)
         Else
+            txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
         Return Replace(txtFrameResponseData.Text, " ", "")
@@ -394,6 +396,7 @@ Error_Exit:
             Dim strFirmwareCmd As String = txtFrameRequestPCDevAdd.Text & txtFrameRequestMicroDevAdd.Text & txtFrameRequestCMD.Text & txtFrameRequestDATALEN.Text & txtFrameRequestData.Text
             txtFrameResponseData.Text = SerialSendReceiveData(strFirmwareCmd, &H8UI)
         Else
+            txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
         Return Replace(txtFrameResponseData.Text, " ", "")

@@ -6,8 +6,7 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
     ''' </summary>
     Private Function Deselect() As String
 
-        ' When no board is present nothing is built or sent. The function still returns whatever
-        ' the response box currently holds.
+        ' When no board is present nothing is built or sent, and an empty reply is returned.
         If _NucleoBoard Then
 
             'Request Frame Construction
@@ -26,6 +25,7 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
             ' Wait Response and store it in the Reponse Text Box
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, 9)
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -340,6 +340,7 @@ Quit:
 
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, CUInt(9 + CInt("&h" & bytesNumber)))
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -415,6 +416,7 @@ Quit:
 
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strSerialBuffer, CUInt(9 + CInt("&h" & bytesNumber)))
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 

@@ -150,8 +150,8 @@ L2:
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
-            ' Without a board nothing is sent, and the following line returns the previous
-            ' response text.
+            ' Without a board nothing is sent, and the response box is emptied.
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -221,8 +221,8 @@ L2:
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
-            ' Without a board nothing is sent, and the following line returns the previous
-            ' response text.
+            ' Without a board nothing is sent, and the response box is emptied.
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -294,8 +294,8 @@ L2:
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
-            ' Without a board nothing is sent, and the following line returns the previous
-            ' response text.
+            ' Without a board nothing is sent, and the response box is emptied.
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -365,8 +365,8 @@ L2:
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
-            ' Without a board nothing is sent, and the following line returns the previous
-            ' response text.
+            ' Without a board nothing is sent, and the response box is emptied.
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -437,8 +437,8 @@ L2:
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
-            ' Without a board nothing is sent, and the following line returns the previous
-            ' response text.
+            ' Without a board nothing is sent, and the response box is emptied.
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -508,8 +508,8 @@ L2:
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
 
         Else
-            ' Without a board nothing is sent, and the following line returns the previous
-            ' response text.
+            ' Without a board nothing is sent, and the response box is emptied.
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 

@@ -22,6 +22,7 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
             Dim txxx As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(txxx, 9)
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
         ' Spaces are stripped so that Mid positions used by callers count hex digits only.
@@ -92,6 +93,7 @@ EndModule:
             Dim txxx As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(txxx, 8)
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
         Return Replace(frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text, " ", "")

@@ -236,6 +236,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text() = SerialSendReceiveData(frame, (8 + CInt("&h" + bytesNumber)))
 
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
@@ -394,6 +395,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text() = SerialSendReceiveData(frame, 7)
 
         Else
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
         End If
 
