@@ -515,13 +515,6 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then e.SuppressKeyPress = True
     End Sub
 
-    Private Shared Function HexKeyChar(ByVal k As System.Windows.Forms.Keys) As Char
-        If k >= System.Windows.Forms.Keys.NumPad0 AndAlso k <= System.Windows.Forms.Keys.NumPad9 Then
-            Return Chr(CInt(k) - CInt(System.Windows.Forms.Keys.NumPad0) + CInt(System.Windows.Forms.Keys.D0))
-        End If
-        Return Chr(CInt(k))
-    End Function
-
     ''' <summary>
     ''' This is the same hex-only filter as mskFillPage's. Each page box has its own copy, so any
     ''' change to the rule must be made in all seventeen handlers.

@@ -479,7 +479,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' </summary>
     Private Sub mskFillPage_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles mskFillEEPROM.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
@@ -488,67 +488,67 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' </summary>
     Private Sub PWData_0_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_0.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
     Private Sub PWData_1_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_1.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
     Private Sub PWData_2_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_2.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
     Private Sub PWData_3_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_3.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
     Private Sub PWData_4_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_4.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
     Private Sub PWData_5_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_5.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
     Private Sub PWData_6_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_6.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
     Private Sub PWData_7_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_7.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
     Private Sub PWData_8_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_8.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
     Private Sub PWData_9_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_9.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub
     Private Sub PWData_10_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles PWDataEEPROM_10.KeyDown
         'Allow only to insert only figures in hexadecimal, holding SUPPR enabled
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True 'prevent WM_CHAR from being called
         End If
     End Sub

@@ -8,27 +8,27 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' This is the same hex-only key test used for the FTM rows and the fill box.
     ''' </summary>
     Private Sub PWData_11_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataEEPROM_11.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWData_12_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataEEPROM_12.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWData_13_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataEEPROM_13.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWData_14_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataEEPROM_14.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWData_15_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataEEPROM_15.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
@@ -511,7 +511,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         ' only when that character is a hex digit, such as 0-9 on the main row or A-F. Other keys,
         ' including Backspace, are suppressed. KeyCode carries the upper-case letter, so Shift
         ' makes no difference to the test.
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
@@ -521,47 +521,47 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     ''' passes, and its "&gt;" mask upper-cases any letter.
     ''' </summary>
     Private Sub PWDataFTM_0_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataFTM_0.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWDataFTM_1_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataFTM_1.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWDataFTM_2_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataFTM_2.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWDataFTM_3_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataFTM_3.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWDataFTM_4_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataFTM_4.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWDataFTM_5_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataFTM_5.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWDataFTM_6_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataFTM_6.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWDataFTM_7_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataFTM_7.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub
     Private Sub PWDataFTM_8_KeyDown(sender As Object, e As KeyEventArgs) Handles PWDataFTM_8.KeyDown
-        If Not (IsNumeric("&h" & Chr(e.KeyCode))) Then
+        If Not (IsNumeric("&h" & HexKeyChar(e.KeyCode))) Then
             e.SuppressKeyPress = True
         End If
     End Sub

@@ -10,43 +10,43 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         ' Chr(KeyCode) is numeric for the main-row digits and A to F. Other keys, Backspace
         ' and arrows included, are suppressed, and SuppressKeyPress also marks the event
         ' handled.
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True
         End If
     End Sub
 
     Private Sub PWDataFTM_10_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWDataFTM_10.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True
         End If
     End Sub
 
     Private Sub PWDataFTM_11_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWDataFTM_11.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True
         End If
     End Sub
 
     Private Sub PWDataFTM_12_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWDataFTM_12.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True
         End If
     End Sub
 
     Private Sub PWDataFTM_13_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWDataFTM_13.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True
         End If
     End Sub
 
     Private Sub PWDataFTM_14_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWDataFTM_14.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True
         End If
     End Sub
 
     Private Sub PWDataFTM_15_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWDataFTM_15.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True
         End If
     End Sub
@@ -140,13 +140,13 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     Private Sub mskFillPASSWORD_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mskFillPASSWORD.KeyDown
         ' This is the same filter as the PWDataFTM handlers. The fill box takes one byte as
         ' two hex digits.
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True
         End If
     End Sub
 
     Private Sub PWDataPASSWORD_0_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PWDataPASSWORD_0.KeyDown
-        If Not IsNumeric("&h" & Chr(e.KeyCode)) Then
+        If Not IsNumeric("&h" & HexKeyChar(e.KeyCode)) Then
             e.SuppressKeyPress = True
         End If
     End Sub
