@@ -419,11 +419,11 @@ Exit_routine:
         bytenumber = numBytesNibbles
         Select Case txtOffsetWriteSYSTEMfile.Text
             ' Comparing a string with Nothing treats Nothing as "", so an empty box matches and is
-            ' set to "00".
+            ' set to "00", as is text that is not hex.
             Case Is = Nothing
                 txtOffsetWriteSYSTEMfile.Text = "00"
             Case Else
-                txtOffsetWriteSYSTEMfile.Text = i2hhh(CLng("&h" & txtOffsetWriteSYSTEMfile.Text), bytenumber)
+                txtOffsetWriteSYSTEMfile.Text = If(IsNumeric("&h" & txtOffsetWriteSYSTEMfile.Text), i2hhh(CLng("&h" & txtOffsetWriteSYSTEMfile.Text), bytenumber), "00")
         End Select
     End Sub
 
@@ -455,7 +455,7 @@ Exit_routine:
             Case Is = Nothing
                 txtDataWriteSYSTEMfile.Text = "00"
             Case Else
-                txtDataWriteSYSTEMfile.Text = i2hhh(CLng("&h" & txtDataWriteSYSTEMfile.Text), bytenumber)
+                txtDataWriteSYSTEMfile.Text = If(IsNumeric("&h" & txtDataWriteSYSTEMfile.Text), i2hhh(CLng("&h" & txtDataWriteSYSTEMfile.Text), bytenumber), "00")
         End Select
     End Sub
 

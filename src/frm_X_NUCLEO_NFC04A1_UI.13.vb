@@ -830,8 +830,9 @@ error_butWriteCCfile_Click:
         Dim tempAddress As Byte
         Dim newAddress As Long
         strValue = txtEEPROMreadAddressLow.Text
-        ' In VB an empty text compares equal to Nothing, so a cleared box falls back to 0000.
-        If strValue = Nothing Then
+        ' In VB an empty text compares equal to Nothing, so a cleared box falls back to 0000, as
+        ' does text that is not hex.
+        If strValue = Nothing OrElse Not IsNumeric("&h" & strValue) Then
             txtEEPROMreadAddressLow.Text = "0000"
         Else
             ' Reformats the entry as four hex digits, so later reads get a fixed-width address.
@@ -864,7 +865,7 @@ error_butWriteCCfile_Click:
         Dim newAddress As Long
         strValue = txtEEPROMreadAddressHigh.Text
         ' A cleared box is refilled with the default high address.
-        If strValue = Nothing Then
+        If strValue = Nothing OrElse Not IsNumeric("&h" & strValue) Then
             txtEEPROMreadAddressHigh.Text = "01FFF"
         Else
             txtEEPROMreadAddressHigh.Text = i2hhh(CLng("&h" & strValue), 4)
