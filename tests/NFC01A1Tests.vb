@@ -124,6 +124,9 @@ Public Class NFC01A1Tests
                 Assert.Equal("00C2", w.txtAnswer.Text)
                 Assert.Contains("HS : SW=I2C SESSION NOT OPENED OR I2C BUS DOWN", Click(w.butSelectAppli))
                 Assert.EndsWith("OK : SW=9000", Click(w.butKillRFSession, w.butSelectAppli))
+                ' Without a board no earlier reply passes for an answer.
+                Ui.Disconnected()
+                Assert.DoesNotContain("OK", Click(w.butGetI2CSession, w.butSelectAppli))
             End Sub)
     End Sub
 

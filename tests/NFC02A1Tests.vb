@@ -41,6 +41,11 @@ Public Class NFC02A1Tests
                    Assert.Equal("N", Cell(w.ListViewEEPROM, &H1004))
                    Assert.All(Enumerable.Range(&H1005, 16), Sub(a) Assert.Equal("FF", Cell(w.ListViewEEPROM, a)))
                    Assert.Equal("N", Cell(w.ListViewEEPROM, &H1015))
+                   ' A high address below the low one is refused and leaves the window usable.
+                   w.txtEEPROMreadAddressHigh.Text = "1004"
+                   w.butEEPROMread.PerformClick()
+                   Assert.Contains("Invalid address range", Ui.Messages)
+                   Assert.True(w.butEEPROMread.Enabled)
                End Sub)
     End Sub
 
@@ -90,6 +95,9 @@ Public Class NFC02A1Tests
                    w.mskFillPage.Focus()
                    w.PWData_0.Focus()
                    Assert.Equal("00000000", w.PWData_0.Text.Replace(" ", ""))
+                   Dim key As New KeyEventArgs(Keys.NumPad7)
+                   Raise(w.PWData_0, "OnKeyDown", key)
+                   Assert.False(key.SuppressKeyPress)
                    w.mskFillPage.Text = "A5"
                    Assert.Equal("A5A5A5A5", w.PWData_0.Text.Replace(" ", ""))
                    w.butLaunchWrite.PerformClick()

@@ -79,6 +79,10 @@ Public Class NFC04A1MemoryTests
                    w.butEEPROMread.PerformClick()
                    Assert.Equal("1000   " & String.Concat(Enumerable.Repeat("A5 ", 16)), w.lstReadEEPROMView.Items(0))
                    Assert.StartsWith("1010   A5 A5 A5 A5 00 ", w.lstReadEEPROMView.Items(1))
+                   ' An empty address box stops the read but leaves the window usable.
+                   w.txtEEPROMreadAddressLow.Text = ""
+                   Assert.ThrowsAny(Of Exception)(Sub() w.butEEPROMread.PerformClick())
+                   Assert.True(w.butEEPROMread.Enabled)
                End Sub)
     End Sub
 
@@ -135,6 +139,9 @@ Public Class NFC04A1MemoryTests
                        key = New KeyEventArgs(Keys.B)
                        Raise(box, "OnKeyDown", key)
                        Assert.False(key.SuppressKeyPress, box.Name)
+                       key = New KeyEventArgs(Keys.NumPad7)
+                       Raise(box, "OnKeyDown", key)
+                       Assert.False(key.SuppressKeyPress, box.Name)
                    Next
                End Sub)
     End Sub
@@ -148,6 +155,10 @@ Public Class NFC04A1MemoryTests
                    Assert.Equal("OK", w.lblI2CcommunicationStatus.Text)
                    w.butReadDynamicRegister_MB_CTRL.PerformClick()
                    Assert.Equal({"1", "0", "0", "0", "0", "0", "0", "0"}, w.gridDynamicRegister_MB_CTRL.Rows.Cast(Of DataGridViewRow).Take(8).Select(Function(r) r.Cells(2).Value.ToString))
+                   ' One typed digit is written as its byte.
+                   WriteMailboxControl(w, "0")
+                   w.butReadDynamicRegister_MB_CTRL.PerformClick()
+                   Assert.Equal("0", w.gridDynamicRegister_MB_CTRL.Rows(0).Cells(2).Value.ToString)
                End Sub)
     End Sub
 
@@ -306,6 +317,11 @@ Public Class NFC04A1MemoryTests
     Public Sub PresentPasswordOpensSessionAndI2CSSOReadShowsIt()
         Ui.Run(Sub()
                    Dim w = Open(Function(f) f.tabPasswordManagement)
+                   ' Present mode offers no write button.
+                   w.butDisplayPresentPASSWORD.PerformClick()
+                   Assert.True(w.butPresentPASSWORD.Visible)
+                   Assert.False(w.butWritePASSWORD.Visible)
+                   w.butCancelPresentWritePASSWORD.PerformClick()
                    Present(w, Zeros)
                    Assert.Equal("01", w.gridDynamicREGISTERS_PASSWORD.Rows(0).Cells(2).Value)
                    Assert.Equal("1", w.gridDynamicREGISTERSbits_I2CSSO.Rows(0).Cells(2).Value)
