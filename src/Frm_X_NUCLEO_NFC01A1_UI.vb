@@ -514,7 +514,7 @@ ExitLine:
         '----------------------------------------------------
         If _NucleoBoard = True Then
 
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H40, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_GetSession, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = "" 'Data starting at character 4 (1 to 10 Length)
             ' DATALEN is the data byte count as four digits: spaces are removed and the character
             ' count is halved. Data "0A 1B" gives 2, and empty data gives 0.
@@ -581,7 +581,7 @@ ExitLine:
         '----------------------------------------------------
         If _NucleoBoard = True Then
 
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H41, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_KillSession, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = "" 'Data starting at character 4 (1 to 10 Length)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
 

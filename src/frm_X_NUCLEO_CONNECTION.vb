@@ -217,14 +217,14 @@ Error_Exit:
     Private Sub butShowX_NUCLEO_NFC01A1_UI_Click(sender As System.Object, e As System.EventArgs) Handles butShowX_NUCLEO_NFC01A1_UI.Click
         ' This overwrites the shared board address field. All frames sent from this form
         ' afterwards carry "B1".
-        txtFrameRequestMicroDevAdd.Text = "B1"
+        txtFrameRequestMicroDevAdd.Text = cSTM32_NFC01_FW_Address
         My.Forms.frm_X_NUCLEO_NFC01A1_UI.Show()
     End Sub
 
     Private Sub butShowX_NUCLEO_NFC02A1_UI_Click_1(sender As System.Object, e As System.EventArgs) Handles butShowX_NUCLEO_NFC02A1_UI.Click
         ' This overwrites the shared board address field. All frames sent from this form
         ' afterwards carry "B2".
-        txtFrameRequestMicroDevAdd.Text = "B2"
+        txtFrameRequestMicroDevAdd.Text = cSTM32_NFC02_FW_Address
         My.Forms.frm_X_NUCLEO_NFC02A1_UI.Show()
     End Sub
 
@@ -238,25 +238,25 @@ Error_Exit:
         ' Radio buttons map to item codes 00 to 05, in rising frequency from 10KHz to 1MHz. If
         ' none is checked, the code falls back to 05 (1MHz), which is also the designer default.
         If rdbI2Cfreq_10KHz.Checked Then
-            strI2Citem = "00"
+            strI2Citem = cCMD_I2C_Frequeny_10KHz
             strI2Cfreq = "10KHz"
         ElseIf rdbI2Cfreq_100KHz.Checked Then
-            strI2Citem = "01"
+            strI2Citem = cCMD_I2C_Frequeny_100KHz
             strI2Cfreq = "100KHz"
         ElseIf rdbI2Cfreq_200KHz.Checked Then
-            strI2Citem = "02"
+            strI2Citem = cCMD_I2C_Frequeny_200KHz
             strI2Cfreq = "200KHz"
         ElseIf rdbI2Cfreq_400KHz.Checked Then
-            strI2Citem = "03"
+            strI2Citem = cCMD_I2C_Frequeny_400KHz
             strI2Cfreq = "400KHz"
         ElseIf rdbI2Cfreq_800KHz.Checked Then
-            strI2Citem = "04"
+            strI2Citem = cCMD_I2C_Frequeny_800KHz
             strI2Cfreq = "800KHz"
         ElseIf rdbI2Cfreq_1MHz.Checked Then
-            strI2Citem = "05"
+            strI2Citem = cCMD_I2C_Frequeny_1MHz
             strI2Cfreq = "1MHz"
         Else
-            strI2Citem = "05"
+            strI2Citem = cCMD_I2C_Frequeny_1MHz
             strI2Cfreq = "1MHz"
         End If
 
@@ -269,7 +269,7 @@ Error_Exit:
         ' The frequency panel is shown only from here. It stays visible until disconnect, so the
         ' frequency can be changed later through butSelectI2Cfreq.
         panI2CfrequencySelection.Visible = True
-        txtFrameRequestMicroDevAdd.Text = "B4"
+        txtFrameRequestMicroDevAdd.Text = cSTM32_NFC04_FW_Address
         My.Forms.frm_X_NUCLEO_NFC04A1_UI.Show()
     End Sub
 
@@ -353,7 +353,7 @@ Error_Exit:
             txtFrameResponseData.Text = ""
             ' The command codes used in this form are &H02 version, &H03 address, &H10 init, &H11
             ' de-init, &H12 query and &H13 frequency.
-            txtFrameRequestCMD.Text = i2hhh(&H10, 2)
+            txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_INIT_DRIVER, 2)
             txtFrameRequestData.Text = ""
             txtFrameRequestDATALEN.Text = i2hhh(0, 4)
             ' A frame is built as hex text in this order: PC address, board address, command, data
@@ -375,7 +375,7 @@ Error_Exit:
     Private Function Nucleo_ST25DV_DeInitDriverI2C() As String
         If _NucleoBoard Then
             txtFrameResponseData.Text = ""
-            txtFrameRequestCMD.Text = i2hhh(&H11, 2)
+            txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_DEINIT_DRIVER, 2)
             txtFrameRequestData.Text = ""
             txtFrameRequestDATALEN.Text = i2hhh(0, 4)
             Dim strFirmwareCmd As String = txtFrameRequestPCDevAdd.Text & txtFrameRequestMicroDevAdd.Text & txtFrameRequestCMD.Text & txtFrameRequestDATALEN.Text & txtFrameRequestData.Text
@@ -390,7 +390,7 @@ Error_Exit:
     Private Function Nucleo_ST25DV_IsDriverI2Cinit() As String
         If _NucleoBoard Then
             txtFrameResponseData.Text = ""
-            txtFrameRequestCMD.Text = i2hhh(&H12, 2)
+            txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_IS_INIT, 2)
             txtFrameRequestData.Text = ""
             txtFrameRequestDATALEN.Text = i2hhh(0, 4)
             Dim strFirmwareCmd As String = txtFrameRequestPCDevAdd.Text & txtFrameRequestMicroDevAdd.Text & txtFrameRequestCMD.Text & txtFrameRequestDATALEN.Text & txtFrameRequestData.Text
@@ -407,7 +407,7 @@ Error_Exit:
     ''' only called after detection has succeeded.
     ''' </summary>
     Private Function CheckFirmwareVersion() As String
-        txtFrameRequestCMD.Text = i2hhh(&H2, 2)
+        txtFrameRequestCMD.Text = i2hhh(cCMD_Check_FirmwareVersion, 2)
         txtFrameRequestData.Text = ""
         txtFrameRequestDATALEN.Text = i2hhh(0, 4)
         Dim strFirmwareCmd As String = txtFrameRequestPCDevAdd.Text & txtFrameRequestMicroDevAdd.Text & txtFrameRequestCMD.Text & txtFrameRequestDATALEN.Text & txtFrameRequestData.Text
@@ -420,7 +420,7 @@ Error_Exit:
     ''' detected on the open port.
     ''' </summary>
     Private Function GetSTM32FirmwareAddress() As String
-        txtFrameRequestCMD.Text = i2hhh(&H3, 2)
+        txtFrameRequestCMD.Text = i2hhh(cCMD_Get_STM32_FW_Address, 2)
         txtFrameRequestData.Text = ""
         txtFrameRequestDATALEN.Text = i2hhh(0, 4)
         Dim strFirmwareCmd As String = txtFrameRequestPCDevAdd.Text & txtFrameRequestMicroDevAdd.Text & txtFrameRequestCMD.Text & txtFrameRequestDATALEN.Text & txtFrameRequestData.Text
@@ -432,22 +432,22 @@ Error_Exit:
         Dim strI2Citem As String
         Dim strI2Cfreq As String
         If rdbI2Cfreq_10KHz.Checked Then
-            strI2Citem = "00"
+            strI2Citem = cCMD_I2C_Frequeny_10KHz
             strI2Cfreq = "10KHz"
         ElseIf rdbI2Cfreq_100KHz.Checked Then
-            strI2Citem = "01"
+            strI2Citem = cCMD_I2C_Frequeny_100KHz
             strI2Cfreq = "100KHz"
         ElseIf rdbI2Cfreq_200KHz.Checked Then
-            strI2Citem = "02"
+            strI2Citem = cCMD_I2C_Frequeny_200KHz
             strI2Cfreq = "200KHz"
         ElseIf rdbI2Cfreq_400KHz.Checked Then
-            strI2Citem = "03"
+            strI2Citem = cCMD_I2C_Frequeny_400KHz
             strI2Cfreq = "400KHz"
         ElseIf rdbI2Cfreq_800KHz.Checked Then
-            strI2Citem = "04"
+            strI2Citem = cCMD_I2C_Frequeny_800KHz
             strI2Cfreq = "800KHz"
         Else
-            strI2Citem = "05"
+            strI2Citem = cCMD_I2C_Frequeny_1MHz
             strI2Cfreq = "1MHz"
         End If
         addLineLog("Select I2C Frequency :")
@@ -458,7 +458,7 @@ Error_Exit:
     End Sub
 
     Private Function SelectI2Cfrequency(strFrequency As String) As String
-        txtFrameRequestCMD.Text = i2hhh(&H13, 2)
+        txtFrameRequestCMD.Text = i2hhh(cCMD_I2C_Frequeny, 2)
         txtFrameRequestData.Text = strFrequency
         ' The data length is 1 because the payload is the single item code byte, written as two
         ' hex characters.

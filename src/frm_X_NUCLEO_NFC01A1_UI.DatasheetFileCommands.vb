@@ -10,7 +10,7 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
         If _NucleoBoard Then
 
             'Request Frame Construction
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(66, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_Deselect, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = ""
             ' DATALEN is derived from the data box after spaces are removed, so the data must be
             ' assigned before this line. An empty data field gives a length of 0.
@@ -85,7 +85,7 @@ Quit:
         If _NucleoBoard Then
 
             'Request Frame Construction
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(67, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_Select_Appli, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = ""
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
 
@@ -234,15 +234,15 @@ Quit:
 
             'Request Frame Construction
             If strFileID = "E103" Then
-                frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(68, 2)
+                frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_Select_CCFile, 2)
                 frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = ""
                 frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             ElseIf strFileID = "E101" Then
-                frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(69, 2)
+                frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_Select_SystemFile, 2)
                 frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = ""
                 frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             Else
-                frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(70, 2)
+                frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_Select_NDEFfile, 2)
                 frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = strFileID
                 frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             End If
@@ -321,7 +321,7 @@ Quit:
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
 
             'Request Frame Construction
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(71, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_ReadBinary, 2)
             ' Offset and count are concatenated as typed, with no conversion, so both must already
             ' be hex. The expected response length grows by the requested byte count, so non-hex
             ' text in the count raises an error in the caller's handler.
@@ -401,7 +401,7 @@ Quit:
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
 
             'Request Frame Construction
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(72, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_ExtendedReadBinary, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = address & bytesNumber
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
 
@@ -473,7 +473,7 @@ Quit:
         If _NucleoBoard Then
 
             'Request Frame Construction
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(73, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_UpdateBinary, 2)
             ' The data field is the offset, then a one-byte length, then the bytes to write. For
             ' example, offset "0000" with "D1010A" gives "000003D1010A", which is 12 characters,
             ' so DATALEN is 6. The length byte is the raw character count halved, so the data box

@@ -62,7 +62,7 @@ L2:
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H4A, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_Verify, 2)
             'Password identification value
             'Verification value
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = strPasswordIdentification & i2hhh(Len(strPasswordValue) \ 2, 2) & strPasswordValue
@@ -138,7 +138,7 @@ L2:
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H4C, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_EnableVerificationRequirement, 2)
             'Attribute
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = strAttribute
             'Change data length
@@ -209,7 +209,7 @@ L2:
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H4D, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_DisableVerificationRequirement, 2)
             'Attribute
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = strAttribute
             'Change data length
@@ -281,7 +281,7 @@ L2:
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H4B, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_ChangeReferenceData, 2)
             'Password identification value
             'Change reference data value
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = strPasswordIdentification & strPasswordValue
@@ -353,7 +353,7 @@ L2:
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H4E, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_EnablePermanentState, 2)
             'Attribute
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = strAttribute
             'Change data length
@@ -425,7 +425,7 @@ L2:
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H4F, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_DisablePermanentState, 2)
             'Attribute
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = strAttribute
             'Change data length
@@ -496,7 +496,7 @@ L2:
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H50, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_SendInterrupt, 2)
             'No data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = ""
             'Change data length

@@ -13,7 +13,7 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
         'Send Update Binary command with the designated state control byte 
 
         If (_NucleoBoard = True) Then
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H51, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_StateControl, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = strStateControlByte
             ' The length counts bytes as two hex characters each, after spaces are removed. "A1
             ' B2" gives 2, and an odd count is truncated by the integer division.
@@ -86,7 +86,7 @@ EndModule:
         'Read GPO pin value to detect if the RF interface is busy
 
         If (_NucleoBoard = True) Then
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(&H52, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_M24SR_ReadGPOpinValue, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = ""
             ' With empty data the length field encodes 0 bytes.
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)

@@ -30,12 +30,12 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
             XX_e = Mid$(gastrNDEFrecords(1), 1, 2)
             XX = CLng("&h" + XX_e) And &H3F
             ' A lone record is both the first and the last, so both flags are set.
-            XX = &HC0 Or XX
+            XX = FLAG_MB Or FLAG_ME Or XX
             Data2Write_L = i2hhh(CLng(XX), 2) & Mid$(gastrNDEFrecords(1), 3, Len(gastrNDEFrecords(1)))
         Else
             XX_e = Mid$(gastrNDEFrecords(1), 1, 2)
             XX = CLng("&h" + XX_e) And &H3F
-            XX = &H80 Or XX
+            XX = FLAG_MB Or XX
             Data2Write_L = i2hhh(CLng(XX), 2) & Mid$(gastrNDEFrecords(1), 3, Len(gastrNDEFrecords(1)))
             ' When this loop ends, Count_L equals glngMNRnumber, so the lines after it flag the
             ' last record. With two records the body never runs and Count_L is already 2.
@@ -47,7 +47,7 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
             Next
             XX_e = Mid$(gastrNDEFrecords(Count_L), 1, 2)
             XX = CLng("&h" + XX_e) And &H3F
-            XX = &H40 Or XX
+            XX = FLAG_ME Or XX
             Data2Write_L = Data2Write_L & i2hhh(CLng(XX), 2) & Mid$(gastrNDEFrecords(Count_L), 3, Len(gastrNDEFrecords(Count_L)))
         End If
 

@@ -166,8 +166,8 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         Do While lngNbByte2ReadTemp > 0
 
             Dim nbbytes4Block As UInt32
-            If lngNbByte2ReadTemp > &H100 Then
-                nbbytes4Block = &H100
+            If lngNbByte2ReadTemp > BULKDATASIZE Then
+                nbbytes4Block = BULKDATASIZE
             Else
                 nbbytes4Block = lngNbByte2ReadTemp
             End If
@@ -223,7 +223,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
 
             'create frame data
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text() = i2hhh(&H10, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text() = i2hhh(cCMD_ST25DV_Read, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text() = deviceselect + address + bytesNumber
 
             'create frame command
@@ -385,7 +385,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
 
             'create frame data
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text() = i2hhh(&H11, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text() = i2hhh(cCMD_ST25DV_Write, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text() = deviceselect + address + bytesNumber + data
 
             'create frame command

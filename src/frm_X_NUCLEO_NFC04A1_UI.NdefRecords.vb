@@ -844,14 +844,14 @@ errReadingtagMemory:
                 ' mask keeps the low six header bits (CF, SR, IL and TNF) and clears MB and ME,
                 ' then both are set because a lone record both begins and ends the message.
                 ' Example: D1 gives 11, then D1.
-                bytenew = byteold And &H3F Or &HC0
+                bytenew = byteold And &H3F Or FLAG_MB Or FLAG_ME
                 strData = i2hhh(bytenew, 2)
                 Message = strData & gastrNDEFrecords(1).Substring(2)
             Case Else
                 strData = Mid(gastrNDEFrecords(1), 1, 2)
                 byteold = CLng("&h" & strData)
                 ' The first of several records gets only MB (&H80). Example: D1 gives 91.
-                bytenew = byteold And &H3F Or &H80
+                bytenew = byteold And &H3F Or FLAG_MB
                 strData = i2hhh(bytenew, 2)
                 Message = strData & gastrNDEFrecords(1).Substring(2)
                 For channel = 2 To glngMNRnumber - 1
@@ -870,7 +870,7 @@ errReadingtagMemory:
                 strData = Mid(gastrNDEFrecords(channel), 1, 2)
                 byteold = CLng("&h" & strData)
                 ' The last record gets only ME (&H40). Example: D1 gives 51.
-                bytenew = byteold And &H3F Or &H40
+                bytenew = byteold And &H3F Or FLAG_ME
                 strData = i2hhh(bytenew, 2)
                 Message = Message & strData & gastrNDEFrecords(channel).Substring(2)
 

@@ -12,7 +12,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             ' Command codes 48 to 55 each select one board operation, so these eight functions
             ' must keep them distinct.
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(48, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_READ, 2)
             ' Data has to be set before DATALEN, because DATALEN is measured from the Data box.
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = address + bytesNumber
             ' DATALEN counts bytes as the hex digits with spaces removed, halved. An address of
@@ -46,7 +46,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         If _NucleoBoard Then
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(50, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_READ_CONFIG, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = address + bytesNumber
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             ' As in the memory read, the count is hex and adds to the fixed 7.
@@ -72,7 +72,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         If _NucleoBoard Then
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(49, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_WRITE, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = address + bytesNumber + data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             Dim response As UInteger = 7
@@ -97,7 +97,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         If _NucleoBoard Then
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(51, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_WRITE_CONFIG, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = address + bytesNumber + data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             Dim response As UInteger = 7
@@ -122,7 +122,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         If _NucleoBoard Then
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(52, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_PRESENT_PASSWORD, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             Dim response As UInteger = 8
@@ -147,7 +147,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         If _NucleoBoard Then
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(53, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_WRITE_PASSWORD, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             Dim response As UInteger = 7
@@ -172,7 +172,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         If _NucleoBoard Then
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(54, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_READ_GPO_PIN, 2)
             ' Clearing Data here keeps a previous request's payload out of this frame.
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = ""
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
@@ -197,7 +197,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         If _NucleoBoard Then
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(55, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_RESET_SET_LPD_PIN, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             Dim response As UInteger = 7

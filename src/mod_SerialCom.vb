@@ -64,7 +64,7 @@ Module mod_SerialCom
             ReDim abytAscii(511)
             ReDim bytResponseBuffer(511)
 
-            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(1, 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(cCMD_Ping, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = ""
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(0, 4)
 
@@ -72,7 +72,7 @@ Module mod_SerialCom
             ' F0 end byte.
             abytAscii(0) = CByte("&h" & cPC_SW_Address)
             abytAscii(1) = &H0
-            abytAscii(2) = &H1
+            abytAscii(2) = cCMD_Ping
             abytAscii(3) = &H0
             abytAscii(4) = &H0
             abytAscii(5) = &HCD
@@ -87,7 +87,7 @@ Module mod_SerialCom
             intBufferSizeResponse = SerialPortCom_read(bytResponseBuffer, 7)
 
             'checkk Status
-            If bytResponseBuffer(2) = 128 Then
+            If bytResponseBuffer(2) = CMD_Reply_OK Then
 
                 Return True
             Else
@@ -533,19 +533,19 @@ Module mod_SerialCom
         ' strErrorCode must be hex digits without a prefix. Text that is not hex makes CLng throw.
         Select Case CLng("&h" & strErrorCode)
 
-            Case &H60
+            Case CMD_Reply_PCAddrError
                 strMessage = "Protocol communication error =  Wrong PC software address (System Error code 0x60)"
-            Case &H61
+            Case CMD_Reply_STM32AddrError
                 strMessage = "Protol communication error = Wrong NUCLEO BOARD Address (System Error code 0x61)"
-            Case &H62
+            Case CMD_Reply_LengthError
                 strMessage = "Protocol communication error = Length error (System Error code 0x62)"
-            Case &H63
+            Case CMD_Reply_DeviceBusy
                 strMessage = "ST25DV Device busy (System Error code 0x63)"
-            Case &H64
+            Case CMD_Reply_WriteTimeout
                 strMessage = "ST25DV write time out error (System Error code 0x64)"
-            Case &H65
+            Case CMD_Reply_WriteNack
                 strMessage = "ST25DV write error : NACK (System Error code 0x65)"
-            Case &H66
+            Case CMD_Reply_CmdError
                 strMessage = "Protocol communication error = CMD not recognized (System Error code 0x66)"
             Case Else
                 strMessage = "System Error code " + strErrorCode + " received : No information "
