@@ -672,7 +672,7 @@ error_butWriteCCfile_Click:
         'read Dynamic register individual byte 
         EnableButtons(False)
 
-        Dim I2CAddress_byte As String
+        Dim strRegisterAddress As String
         Dim Dynamic_register_content As String
         Dim DynamicREGISTERSaddress As Long = &H2004
         Dim DynamicREGISTERS_nbytes As Long = 1
@@ -681,11 +681,11 @@ error_butWriteCCfile_Click:
         'calculate the number of EEPROM to read (in blocks of 16 or 64 bytes)
         iRegister_size = (DynamicREGISTERS_nbytes - 1) \ gMemoryOrganisation
 
-        I2CAddress_byte = i2hhh(DynamicREGISTERSaddress, 4)
+        strRegisterAddress = i2hhh(DynamicREGISTERSaddress, 4)
         Dim ByteToRead As String = i2hhh(DynamicREGISTERS_nbytes, 4)
 
         addLineLog("READ DYNAMIC REGISTER I2C SSO address 0x2004")
-        Dim StrI2C As String = Nucleo_ST25DV_READ(I2CAddress_byte, ByteToRead)
+        Dim StrI2C As String = Nucleo_ST25DV_READ(strRegisterAddress, ByteToRead)
 
         If frm_X_NUCLEO_CONNECTION.txtFrameResponseStatus.Text = "80" Then 'if Ok
             addLineLogWithoutNumber("> Read 0k ")

@@ -303,20 +303,20 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         ' 8198 is &H2006, passed on as four hex digits.
         Dim registeraddress As Long = 8198  'value in decimal for I2C protocol 
         ' Byte count for the write: one byte.
-        Dim DataWrite As Long = 1
+        Dim byteCount As Long = 1
         ' This box has no hex key filter or LostFocus rewrite, so its text is checked and
         ' padded to two hex digits here before the write.
-        Dim txtDynamicRegister_DataWrite As String = txtMBdynRegData.Text
-        If txtDynamicRegister_DataWrite.Length = 0 OrElse txtDynamicRegister_DataWrite.Length > 2 OrElse Not IsNumeric("&h" & txtDynamicRegister_DataWrite) Then
+        Dim strDataWrite As String = txtMBdynRegData.Text
+        If strDataWrite.Length = 0 OrElse strDataWrite.Length > 2 OrElse Not IsNumeric("&h" & strDataWrite) Then
             Beep()
             Exit Sub
         End If
-        txtDynamicRegister_DataWrite = i2hhh(CLng("&h" & txtDynamicRegister_DataWrite), 2)
-        Dim txtDynamicRegister_DataWritecount As String = i2hhh(DataWrite, 4)
-        Dim txtDynamicRegister_DynamicRegisteraddress As String
-        txtDynamicRegister_DynamicRegisteraddress = i2hhh(registeraddress, 4)
-        addLineLog("Write Dynamic Register address= " & "0x" & txtDynamicRegister_DynamicRegisteraddress & " with data " & "0x" & txtDynamicRegister_DataWrite)
-        Dim strtemp = Nucleo_ST25DV_WRITE(txtDynamicRegister_DynamicRegisteraddress, txtDynamicRegister_DataWrite, txtDynamicRegister_DataWritecount)
+        strDataWrite = i2hhh(CLng("&h" & strDataWrite), 2)
+        Dim strByteCount As String = i2hhh(byteCount, 4)
+        Dim strRegisterAddress As String
+        strRegisterAddress = i2hhh(registeraddress, 4)
+        addLineLog("Write Dynamic Register address= " & "0x" & strRegisterAddress & " with data " & "0x" & strDataWrite)
+        Dim strtemp = Nucleo_ST25DV_WRITE(strRegisterAddress, strDataWrite, strByteCount)
         If frm_X_NUCLEO_CONNECTION.txtFrameResponseStatus.Text = "80" Then
             addLineLogWithoutNumber("> Write 0k ")
             lblI2CcommunicationStatus.Text = "OK"

@@ -332,7 +332,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
     Private Sub butReadNDEFfile_Click(sender As Object, e As EventArgs) Handles butReadNDEFfile.Click
 
         Dim datai As Long
-        Dim calibration_data(10000) As String
+        Dim ccBytes(10000) As String
         Dim strI2Cdata As String = ""
         Dim strBuffData As String = ""
 
@@ -410,8 +410,8 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             For ByteCounter = 0 To 3
                 ' strI2Cdata is a hex string with two characters per byte, so byte n is at
                 ' character 2n+1.
-                calibration_data(Read_IndexByteCounter + ByteCounter) = Mid(strI2Cdata, (ByteCounter * 2) + 1, 2)
-                strBuffData = strBuffData & calibration_data(Read_IndexByteCounter + ByteCounter) & " "
+                ccBytes(Read_IndexByteCounter + ByteCounter) = Mid(strI2Cdata, (ByteCounter * 2) + 1, 2)
+                strBuffData = strBuffData & ccBytes(Read_IndexByteCounter + ByteCounter) & " "
             Next ByteCounter
 
             strBuffData = strBuffData & vbCrLf
@@ -424,7 +424,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         '**************************************************************************************
         ' Bytes 1 : Magic number = E1h or E2h
         '**************************************************************************************
-        X_0001_magicNumber = CInt("&h" & calibration_data(BufferByteIndex))
+        X_0001_magicNumber = CInt("&h" & ccBytes(BufferByteIndex))
         ' E1 means a 4-byte CC and E2 an extended CC. Any other magic number stops reading before
         ' anything is decoded.
         If X_0001_magicNumber = &HE1 Then
@@ -440,14 +440,14 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         ' Bytes 2 : Version number =01 00 ab with a= 0 Major version / b=0 Minor version
         '**************************************************************************************
         BufferByteIndex = BufferByteIndex + 1
-        X_0002_VersionNumber = CInt("&h" & calibration_data(BufferByteIndex))
+        X_0002_VersionNumber = CInt("&h" & ccBytes(BufferByteIndex))
 
 
         '**************************************************************************************
         ' Bytes 3  : = 08 : MemorySize 
         '**************************************************************************************
         BufferByteIndex = BufferByteIndex + 1
-        X_0005_MemorySize = CInt("&h" & calibration_data(BufferByteIndex))
+        X_0005_MemorySize = CInt("&h" & ccBytes(BufferByteIndex))
 
         ' see data in the datasheet for more explanation with the following values
         If X_0005_MemorySize = 0 Then
@@ -460,7 +460,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         ' Bytes 4 : Other bytes identify the Accessconditions read and write = 00h 
         '**************************************************************************************
         BufferByteIndex = BufferByteIndex + 1
-        X_0003_AccessConditionRead = CInt("&h" & calibration_data(BufferByteIndex))
+        X_0003_AccessConditionRead = CInt("&h" & ccBytes(BufferByteIndex))
         ' see data in the datasheet for more explanation with the following values
         If (X_0003_AccessConditionRead And &H1) = 1 Then
             bCheckSystemfile = True
@@ -493,8 +493,8 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
                 lblI2CcommunicationStatus.Text = "OK"
 
                 For ByteCounter = 0 To 3
-                    calibration_data(Read_IndexByteCounter + ByteCounter) = Mid(strI2Cdata, (ByteCounter * 2) + 1, 2)
-                    strBuffData = strBuffData & calibration_data(Read_IndexByteCounter + ByteCounter) & " "
+                    ccBytes(Read_IndexByteCounter + ByteCounter) = Mid(strI2Cdata, (ByteCounter * 2) + 1, 2)
+                    strBuffData = strBuffData & ccBytes(Read_IndexByteCounter + ByteCounter) & " "
                 Next ByteCounter
 
                 strBuffData = strBuffData & vbCrLf
@@ -507,26 +507,26 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             ' Extended CC byte 1:  03 : Tag, 
             '**************************************************************************************
             BufferByteIndex = BufferByteIndex + 1
-            ExtCC_Tag = CInt("&h" & calibration_data(BufferByteIndex))
+            ExtCC_Tag = CInt("&h" & ccBytes(BufferByteIndex))
 
             '**************************************************************************************
             ' Extended CC byte 2: 03 : Lenght
             '**************************************************************************************
             BufferByteIndex = BufferByteIndex + 1
-            ExtCC_Length = CInt("&h" & calibration_data(BufferByteIndex))
+            ExtCC_Length = CInt("&h" & ccBytes(BufferByteIndex))
 
 
             '**************************************************************************************
             ' Extended CC byte 3: 01 : Version number
             '**************************************************************************************
             BufferByteIndex = BufferByteIndex + 1
-            ExtCC_VersionNumber = CInt("&h" & calibration_data(BufferByteIndex))
+            ExtCC_VersionNumber = CInt("&h" & ccBytes(BufferByteIndex))
 
             '**************************************************************************************
             ' Extended CC byte 4: 40: memorysize
             '**************************************************************************************
             BufferByteIndex = BufferByteIndex + 1
-            ExtCC_MemorySize = CInt("&h" & calibration_data(BufferByteIndex))
+            ExtCC_MemorySize = CInt("&h" & ccBytes(BufferByteIndex))
 
         Else
             ' *** CASE of NORMAL CC file
@@ -554,11 +554,11 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
                 lblI2CcommunicationStatus.Text = "OK"
 
                 For ByteCounter = 0 To 3
-                    calibration_data(Read_IndexByteCounter + ByteCounter) = Mid(strI2Cdata, (ByteCounter * 2) + 1, 2)
+                    ccBytes(Read_IndexByteCounter + ByteCounter) = Mid(strI2Cdata, (ByteCounter * 2) + 1, 2)
                     ' read_data collects hex from the first TLV byte onward. It is the string
                     ' later handed to the decoder, after the TLV header is cut off.
                     read_data = read_data & Mid(strI2Cdata, (ByteCounter * 2) + 1, 2)
-                    strBuffData = strBuffData & calibration_data(Read_IndexByteCounter + ByteCounter) & " "
+                    strBuffData = strBuffData & ccBytes(Read_IndexByteCounter + ByteCounter) & " "
                 Next ByteCounter
 
                 strBuffData = strBuffData & vbCrLf
@@ -641,7 +641,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         ' *** AFTER THE PAGE HEADER - READ THE CALIBRATION VALUES FOLLOWING THE 2 PAGES
         ' ***
         BufferByteIndex = BufferByteIndex + 1
-        X_00xx_currentReg = calibration_data(BufferByteIndex)
+        X_00xx_currentReg = ccBytes(BufferByteIndex)
 
 
         ' *** Decoding the data - WARNING - use the buffer not the reformating data
@@ -669,12 +669,12 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             ' after this tag, skipping the length byte and the three value bytes. read_data is not
             ' advanced for this TLV.
             BufferByteIndex = BufferByteIndex + 1
-            TLV_L = calibration_data(BufferByteIndex)
+            TLV_L = ccBytes(BufferByteIndex)
             BufferByteIndex = BufferByteIndex + 1
             BufferByteIndex = BufferByteIndex + 1
             BufferByteIndex = BufferByteIndex + 1
             BufferByteIndex = BufferByteIndex + 1
-            X_00xx_currentReg = calibration_data(BufferByteIndex)
+            X_00xx_currentReg = ccBytes(BufferByteIndex)
             Select Case X_00xx_currentReg
                 Case "00"
                     TLV_T = "Used to Padding"
@@ -701,7 +701,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             Dim X_00xx_currentReg_V2 As String
 
             BufferByteIndex = BufferByteIndex + 1
-            X_00xx_currentReg_L = calibration_data(BufferByteIndex)
+            X_00xx_currentReg_L = ccBytes(BufferByteIndex)
 
             ' 00 : 1 byte data
             ' ff + 2 bytes
@@ -711,9 +711,9 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
                     GoTo ExitReadingNDEFfile
                 Case "FF"
                     BufferByteIndex = BufferByteIndex + 1
-                    X_00xx_currentReg_V1 = calibration_data(BufferByteIndex)
+                    X_00xx_currentReg_V1 = ccBytes(BufferByteIndex)
                     BufferByteIndex = BufferByteIndex + 1
-                    X_00xx_currentReg_V2 = calibration_data(BufferByteIndex)
+                    X_00xx_currentReg_V2 = ccBytes(BufferByteIndex)
                     ' In the three-byte length form the next two bytes are a big-endian length.
                     ' Example: FF 01 2C gives &H012C = 300 bytes.
                     L_lenght = CLng("&h" & X_00xx_currentReg_V1 & X_00xx_currentReg_V2)
@@ -751,10 +751,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
                     lblI2CcommunicationStatus.Text = "OK"
 
                     For ByteCounter = 0 To 3
-                        calibration_data(Read_IndexByteCounter + DataLenthCounter + ByteCounter) = Mid(strI2Cdata, (ByteCounter * 2) + 1, 2)
+                        ccBytes(Read_IndexByteCounter + DataLenthCounter + ByteCounter) = Mid(strI2Cdata, (ByteCounter * 2) + 1, 2)
 
                         read_data = read_data & Mid(strI2Cdata, (ByteCounter * 2) + 1, 2)
-                        strBuffData = strBuffData & calibration_data(Read_IndexByteCounter + DataLenthCounter + ByteCounter) & " "
+                        strBuffData = strBuffData & ccBytes(Read_IndexByteCounter + DataLenthCounter + ByteCounter) & " "
                     Next ByteCounter
 
                     strBuffData = strBuffData & vbCrLf
@@ -824,7 +824,7 @@ errReadingtagMemory:
         LogModule.addLineLog("WRITE NDEF MESSAGE : ")
 
         ' Build the NDEF message final
-        Dim channel As Integer
+        Dim recordIndex As Integer
         Dim byteold As Long
         Dim bytenew As Long
         Dim Message As String = ""
@@ -854,25 +854,25 @@ errReadingtagMemory:
                 bytenew = byteold And &H3F Or FLAG_MB
                 strData = i2hhh(bytenew, 2)
                 Message = strData & gastrNDEFrecords(1).Substring(2)
-                For channel = 2 To glngMNRnumber - 1
-                    strData = Mid(gastrNDEFrecords(channel), 1, 2)
+                For recordIndex = 2 To glngMNRnumber - 1
+                    strData = Mid(gastrNDEFrecords(recordIndex), 1, 2)
                     byteold = CLng("&h" & strData)
                     ' Middle records get neither MB nor ME, so only the low six bits stay.
                     ' Example: D1 gives 11.
                     bytenew = byteold And &H3F Or &H0
                     strData = i2hhh(bytenew, 2)
-                    Message = Message & strData & gastrNDEFrecords(channel).Substring(2)
+                    Message = Message & strData & gastrNDEFrecords(recordIndex).Substring(2)
                 Next
 
-                ' This relies on the For loop leaving channel one past its limit, which is
-                ' glngMNRnumber. With exactly two records the loop body never runs and channel
+                ' This relies on the For loop leaving recordIndex one past its limit, which is
+                ' glngMNRnumber. With exactly two records the loop body never runs and recordIndex
                 ' stays 2, so this still picks the last record.
-                strData = Mid(gastrNDEFrecords(channel), 1, 2)
+                strData = Mid(gastrNDEFrecords(recordIndex), 1, 2)
                 byteold = CLng("&h" & strData)
                 ' The last record gets only ME (&H40). Example: D1 gives 51.
                 bytenew = byteold And &H3F Or FLAG_ME
                 strData = i2hhh(bytenew, 2)
-                Message = Message & strData & gastrNDEFrecords(channel).Substring(2)
+                Message = Message & strData & gastrNDEFrecords(recordIndex).Substring(2)
 
         End Select
 

@@ -6,7 +6,7 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
 
         ' The FTM data goes to 0x2008 (8200). The log line shows it in the same 4-character
         ' form that is sent.
-        Dim studentID As Long = &H2008
+        Dim registerAddress As Long = &H2008
         ' The byte count comes straight from the combo text. Text that is not a number fails
         ' this conversion before anything is sent.
         Dim FTMdataLength As Long = cboFTMwriteBytesNumber.Text, FTMnumberOfBlocks As Long
@@ -16,11 +16,11 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         FTMnumberOfBlocks = (FTMdataLength - 1) \ gMemoryOrganisation
 
         Dim frameTimes As Double
-        Dim numberOfZeros As String
+        Dim addressHex As String
 
         Dim FTMdataMSBlength As String = Nothing
         Dim FTMdataFullString As String = ""
-        Dim FTMdataByte As String
+        Dim FTMwriteReply As String
 
         Dim framestreamResult As String
         Dim list As String()
@@ -50,10 +50,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         FTMdataFullString = Replace(FTMdataFullString, " ", "")
 
         FTMdataMSBlength = i2hhh(FTMdataLength, 4)
-        numberOfZeros = i2hhh(studentID, 4)
+        addressHex = i2hhh(registerAddress, 4)
 
-        addLineLog("WRITE FTM " & FTMdataLength & " bytes @ address " & numberOfZeros)
-        FTMdataByte = Nucleo_ST25DV_WRITE(numberOfZeros, FTMdataFullString, FTMdataMSBlength)
+        addLineLog("WRITE FTM " & FTMdataLength & " bytes @ address " & addressHex)
+        FTMwriteReply = Nucleo_ST25DV_WRITE(addressHex, FTMdataFullString, FTMdataMSBlength)
 
         ' Status "80" is the only success code. The status is read from the connection form
         ' after the call, so it reflects the frame just exchanged. Any other code is turned
@@ -114,12 +114,12 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
         LengthFrame = EndAddr - next_beg_block_addr + 1
 
         Dim frameTimes As Double
-        Dim numberOfZeros As String, frameLengthHex As String
-        Dim studentID As String = i2hhh(next_beg_block_addr, 4)
+        Dim frameLengthHex As String
+        Dim addressHex As String = i2hhh(next_beg_block_addr, 4)
         frameLengthHex = i2hhh(LengthFrame, 4)
 
         addLineLog("READ ALL DYNAMIC REGISTERS from address 0x2000 to address 0x2007 :")
-        Dim ReadData As String = Nucleo_ST25DV_READ(studentID, frameLengthHex)
+        Dim ReadData As String = Nucleo_ST25DV_READ(addressHex, frameLengthHex)
         If frm_X_NUCLEO_CONNECTION.txtFrameResponseStatus.Text = "80" Then
             addLineLogWithoutNumber("> Read 0k ")
             lblI2CcommunicationStatus.Text = "OK"
@@ -204,13 +204,13 @@ FIN:
             gridDynamicREGISTERS.Rows(CurrentLine).Cells(2).Value = ""
 
             Dim frameTimes As Double
-            Dim numberOfZeros As String, frameLengthHex As String
-            Dim studentID As String = i2hhh(StartAddr, 4)
+            Dim frameLengthHex As String
+            Dim addressHex As String = i2hhh(StartAddr, 4)
             ' A single register is read, so the length is always 1.
             frameLengthHex = i2hhh(1, 4)
 
-            addLineLog("READ DYNAMIC REGISTER address 0x" & studentID & " :")
-            Dim ReadData As String = Nucleo_ST25DV_READ(studentID, frameLengthHex)
+            addLineLog("READ DYNAMIC REGISTER address 0x" & addressHex & " :")
+            Dim ReadData As String = Nucleo_ST25DV_READ(addressHex, frameLengthHex)
 
             If frm_X_NUCLEO_CONNECTION.txtFrameResponseStatus.Text = "80" Then
                 addLineLogWithoutNumber("> Read 0k ")
@@ -256,11 +256,11 @@ FIN:
 
         ' The target address is taken from the read address box, as hex, not from the write
         ' panel. No range check is made here.
-        Dim studentID As Long = "&h" & txtDynamicREGISTERSaddress.Text
+        Dim registerAddress As Long = "&h" & txtDynamicREGISTERSaddress.Text
         Dim FrameLength As Long = 1
 
         Dim frameTimes As Double
-        Dim numberOfZeros As String
+        Dim addressHex As String
         Dim framestreamResult As String
         Dim list As String()
         Dim delimiterChars As Char() = {"."c}
@@ -269,11 +269,11 @@ FIN:
         Dim FrameData As String = txtDynamicREGISTERdataWrite.Text
         Dim FrameLengthHex As String = i2hhh(FrameLength, 4)
 
-        numberOfZeros = i2hhh(studentID, 4)
+        addressHex = i2hhh(registerAddress, 4)
 
-        addLineLog("Write Dynamic Register address= 0x" & numberOfZeros & " with data 0x" & FrameData)
+        addLineLog("Write Dynamic Register address= 0x" & addressHex & " with data 0x" & FrameData)
 
-        Dim FrameReceived As String = Nucleo_ST25DV_WRITE(numberOfZeros, FrameData, FrameLengthHex)
+        Dim FrameReceived As String = Nucleo_ST25DV_WRITE(addressHex, FrameData, FrameLengthHex)
 
         If frm_X_NUCLEO_CONNECTION.txtFrameResponseStatus.Text = "80" Then
             addLineLogWithoutNumber("> Write 0k ")
@@ -355,14 +355,14 @@ FIN:
         LengthFrame = EndAddr - next_beg_block_addr + 1
 
         Dim frameTimes As Double
-        Dim numberOfZeros As String, frameLengthHex As String
-        Dim studentID As String = i2hhh(next_beg_block_addr, 4)
+        Dim frameLengthHex As String
+        Dim addressHex As String = i2hhh(next_beg_block_addr, 4)
         frameLengthHex = i2hhh(LengthFrame, 4)
 
         addLineLog("READ ALL STATIC REGISTERS from address 0x0000 to address 0x0013 :")
         ' Static registers go through the configuration read, not the plain read used for the
         ' dynamic area.
-        Dim ReadData As String = Nucleo_ST25DV_READ_CONFIGURATION(studentID, frameLengthHex)
+        Dim ReadData As String = Nucleo_ST25DV_READ_CONFIGURATION(addressHex, frameLengthHex)
 
         If frm_X_NUCLEO_CONNECTION.txtFrameResponseStatus.Text = "80" Then
             addLineLogWithoutNumber("> Read 0k ")
@@ -406,11 +406,11 @@ FIN:
 
         ' The address box is read as hex. Unlike the dynamic single read, this path has no
         ' range check.
-        Dim studentID As Long = "&h" & txtStaticREGISTERaddress.Text
+        Dim registerAddress As Long = "&h" & txtStaticREGISTERaddress.Text
         Dim FrameLength As Long = 1
 
         Dim frameTimes As Double
-        Dim numberOfZeros As String
+        Dim addressHex As String
         Dim framestreamResult As String
         Dim list As String()
         Dim delimiterChars As Char() = {"."c}
@@ -418,12 +418,12 @@ FIN:
         Dim FrameData As String = txtStaticREGISTERdataWrite.Text
         Dim FrameLengthHex As String = i2hhh(FrameLength, 4)
 
-        numberOfZeros = i2hhh(studentID, 4)
+        addressHex = i2hhh(registerAddress, 4)
 
-        addLineLog("Write Static Register address= 0x" & numberOfZeros & " with data 0x" & FrameData)
+        addLineLog("Write Static Register address= 0x" & addressHex & " with data 0x" & FrameData)
 
         ' Static writes use the configuration write, with a 1-byte length.
-        Dim FrameReceived As String = Nucleo_ST25DV_WRITE_CONFIGURATION(numberOfZeros, FrameData, FrameLengthHex)
+        Dim FrameReceived As String = Nucleo_ST25DV_WRITE_CONFIGURATION(addressHex, FrameData, FrameLengthHex)
 
         If frm_X_NUCLEO_CONNECTION.txtFrameResponseStatus.Text = "80" Then
             addLineLogWithoutNumber("> Write 0k ")
@@ -487,12 +487,12 @@ FIN:
         EndAddr = 35
         LengthFrame = EndAddr - next_beg_block_addr + 1
         Dim frameTimes As Double
-        Dim numberOfZeros As String, frameLengthHex As String
-        Dim studentID As String = i2hhh(next_beg_block_addr, 4)
+        Dim frameLengthHex As String
+        Dim addressHex As String = i2hhh(next_beg_block_addr, 4)
         frameLengthHex = i2hhh(LengthFrame, 4)
 
         addLineLog("READ ALL STATIC REGISTERS from address 0x0010 to address 0x0023 :")
-        Dim ReadData As String = Nucleo_ST25DV_READ_CONFIGURATION(studentID, frameLengthHex)
+        Dim ReadData As String = Nucleo_ST25DV_READ_CONFIGURATION(addressHex, frameLengthHex)
 
         If frm_X_NUCLEO_CONNECTION.txtFrameResponseStatus.Text = "80" Then
             addLineLogWithoutNumber("> Read 0k ")

@@ -21,12 +21,12 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             ' bytesNumber is read as hex, so "10" asks for 16 bytes and the reply is expected to
             ' be 7 + 16 = 23 bytes. An empty or non-hex count makes CInt throw before anything is
             ' sent.
-            Dim response As UInteger = 7 + CInt("&h" & bytesNumber)
+            Dim responseLength As UInteger = 7 + CInt("&h" & bytesNumber)
 
             ' Frame order is PC device address, board device address, command, length, data. The
             ' two addresses are not set here and are taken as they stand in the connection form.
             Dim CmdToSend As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, responseLength)
 
         Else
             ' Without a board nothing goes over the serial link and only this message is shown.
@@ -50,10 +50,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = address + bytesNumber
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             ' As in the memory read, the count is hex and adds to the fixed 7.
-            Dim response As UInteger = 7 + CInt("&h" & bytesNumber)
+            Dim responseLength As UInteger = 7 + CInt("&h" & bytesNumber)
 
             Dim CmdToSend As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, responseLength)
 
         Else
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
@@ -75,10 +75,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_WRITE, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = address + bytesNumber + data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
-            Dim response As UInteger = 7
+            Dim responseLength As UInteger = 7
 
             Dim CmdToSend As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, responseLength)
 
         Else
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
@@ -100,10 +100,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_WRITE_CONFIG, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = address + bytesNumber + data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
-            Dim response As UInteger = 7
+            Dim responseLength As UInteger = 7
 
             Dim CmdToSend As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, responseLength)
 
         Else
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
@@ -125,10 +125,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_PRESENT_PASSWORD, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
-            Dim response As UInteger = 8
+            Dim responseLength As UInteger = 8
 
             Dim CmdToSend As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, responseLength)
 
         Else
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
@@ -150,10 +150,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_WRITE_PASSWORD, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
-            Dim response As UInteger = 7
+            Dim responseLength As UInteger = 7
 
             Dim CmdToSend As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, responseLength)
 
         Else
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
@@ -176,10 +176,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             ' Clearing Data here keeps a previous request's payload out of this frame.
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = ""
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
-            Dim response As UInteger = 8
+            Dim responseLength As UInteger = 8
 
             Dim CmdToSend As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, responseLength)
 
         Else
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
@@ -200,10 +200,10 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
             frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text = i2hhh(CMD_ST25DV_RESET_SET_LPD_PIN, 2)
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = data
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
-            Dim response As UInteger = 7
+            Dim responseLength As UInteger = 7
 
             Dim CmdToSend As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text + frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, response)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = mod_SerialCom.SerialSendReceiveData(CmdToSend, responseLength)
 
         Else
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
