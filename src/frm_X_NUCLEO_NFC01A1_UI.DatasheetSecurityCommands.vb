@@ -58,7 +58,7 @@ L2:
     ''' This function sends Verify  to X-NUCLEO-NFC01A1 board
     Private Function Verify(ByVal strPasswordIdentification As String, ByVal strPasswordValue As String) As String
         'Variable declaration
-        Dim strFrameRequestDATA As String
+        Dim strFrameRequest As String
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
@@ -69,10 +69,10 @@ L2:
             'Change data length
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             'Build Name of the FrameRequest (Overall Command)
-            strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
+            strFrameRequest = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequest, 9)
 
         Else
             ' Shown when _NucleoBoard is False. No frame is sent, and the response box keeps its
@@ -134,7 +134,7 @@ L2:
     ''' This function sends Enable verification requirement to X-NUCLEO-NFC01A1 board
     Private Function EnableVerificationRequirement(ByVal strAttribute As String) As String
         'Variable declaration
-        Dim strFrameRequestDATA As String
+        Dim strFrameRequest As String
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
@@ -144,10 +144,10 @@ L2:
             'Change data length
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             'Build Name of the FrameRequest (Overall Command)
-            strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
+            strFrameRequest = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequest, 9)
 
         Else
             ' Without a board nothing is sent, and the response box is emptied.
@@ -205,7 +205,7 @@ L2:
     ''' This function sends Disable verification requirement to X-NUCLEO-NFC01A1 board
     Private Function DisableVerificationRequirement(ByVal strAttribute As String) As String
         'Variable declaration
-        Dim strFrameRequestDATA As String
+        Dim strFrameRequest As String
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
@@ -215,10 +215,10 @@ L2:
             'Change data length
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             'Build Name of the FrameRequest (Overall Command)
-            strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
+            strFrameRequest = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequest, 9)
 
         Else
             ' Without a board nothing is sent, and the response box is emptied.
@@ -277,7 +277,7 @@ L2:
     ''' This function sends Change reference data to X-NUCLEO-NFC01A1 board
     Private Function ChangeReferenceData(ByVal strPasswordIdentification As String, ByVal strPasswordValue As String) As String
         'Variable declaration
-        Dim strFrameRequestDATA As String
+        Dim strFrameRequest As String
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
@@ -288,10 +288,10 @@ L2:
             'Change data length
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             'Build Name of the FrameRequest (Overall Command)
-            strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
+            strFrameRequest = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequest, 9)
 
         Else
             ' Without a board nothing is sent, and the response box is emptied.
@@ -349,7 +349,7 @@ L2:
     ''' This function sends Enable permanent state to X-NUCLEO-NFC01A1 board
     Private Function EnablePermanentState(ByVal strAttribute As String) As String
         'Variable declaration
-        Dim strFrameRequestDATA As String
+        Dim strFrameRequest As String
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
@@ -359,10 +359,10 @@ L2:
             'Change data length
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             'Build Name of the FrameRequest (Overall Command)
-            strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
+            strFrameRequest = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequest, 9)
 
         Else
             ' Without a board nothing is sent, and the response box is emptied.
@@ -421,7 +421,7 @@ L2:
     ''' This function sends Disable permanent state to X-NUCLEO-NFC01A1 board
     Private Function DisablePermanentState(ByVal strAttribute As String) As String
         'Variable declaration
-        Dim strFrameRequestDATA As String
+        Dim strFrameRequest As String
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
@@ -431,10 +431,10 @@ L2:
             'Change data length
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             'Build Name of the FrameRequest (Overall Command)
-            strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
+            strFrameRequest = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequest, 9)
 
         Else
             ' Without a board nothing is sent, and the response box is emptied.
@@ -492,7 +492,7 @@ L2:
     ''' This function sends Send Interrupt to X-NUCLEO-NFC01A1 board
     Private Function SendInterrupt() As String
         'Variable declaration
-        Dim strFrameRequestDATA As String
+        Dim strFrameRequest As String
         'Change command data field
         If _NucleoBoard = True Then
             'Change command code field
@@ -502,10 +502,10 @@ L2:
             'Change data length
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             'Build Name of the FrameRequest (Overall Command)
-            strFrameRequestDATA = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
+            strFrameRequest = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
 
             'Send data via the COM Port
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequestDATA, 9)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrameRequest, 9)
 
         Else
             ' Without a board nothing is sent, and the response box is emptied.

@@ -141,7 +141,7 @@ Process_CLOSE_SESSION:
         ' Same chain as the interrupt sequence, with Manage State Control in place of the
         ' Interrupt command.
         Dim RetrievedData As String
-        Dim BinaryDataToSend As String
+        Dim strOffset As String
         Dim StateControlValue As String
         ' A runtime error ends the run on Err_Comm_Error without a Deselect.
         On Error GoTo Err_Comm_Error
@@ -288,7 +288,7 @@ Process_CLOSE_SESSION:
     Private Sub butREADReadAccessRights_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butREADReadAccessRights.Click
         ' Reads one byte at offset 000D of the CC file E103 and shows it as two hex characters.
         Dim RetrievedData As String
-        Dim BinaryDataToSend As String
+        Dim strOffset As String
         On Error GoTo Err_Comm_Error
 
         ' "XX" stays in the box unless the read succeeds, so a failed run never leaves the
@@ -341,10 +341,10 @@ Process_CLOSE_SESSION:
         End If
 
         ' Send Read binary command
-        BinaryDataToSend = "000D"
+        strOffset = "000D"
         addLineLogWithoutNumber("Send Read Binary command")
         ' The second argument asks for one byte ("01").
-        RetrievedData = ReadBinary(BinaryDataToSend, "01")
+        RetrievedData = ReadBinary(strOffset, "01")
         ' Data comes before the status, so the status is the last four characters. Example: reply
         ' "009000" has length 6, so Mid starts at 6-4+1 = 3 and yields "9000", and the data byte
         ' is "00". A reply shorter than four characters gives a start below 1, which makes Mid
@@ -418,7 +418,7 @@ Process_CLOSE_SESSION:
     Private Sub butREADWriteAccessRights_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butREADWriteAccessRights.Click
         ' Same as the read-rights sequence, but at offset 000E, and it fills txtWriteAccessRights.
         Dim RetrievedData As String
-        Dim BinaryDataToSend As String
+        Dim strOffset As String
         On Error GoTo Err_Comm_Error
 
         ' "XX" remains unless the Read Binary step reports 9000.
@@ -469,10 +469,10 @@ Process_CLOSE_SESSION:
         End If
 
         ' Send Read binary command
-        BinaryDataToSend = "000E"
+        strOffset = "000E"
         addLineLogWithoutNumber("Send Read Binary command")
         ' One byte is requested at offset 000E.
-        RetrievedData = ReadBinary(BinaryDataToSend, "01")
+        RetrievedData = ReadBinary(strOffset, "01")
         ' Same tail status check as the read-rights sequence. A reply shorter than four characters
         ' raises an error in Mid and ends on Err_Comm_Error.
         If (mid(RetrievedData, Len(RetrievedData) - 4 + 1, 4) = "9000") Then '9000 Status

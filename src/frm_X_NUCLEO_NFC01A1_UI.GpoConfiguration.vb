@@ -19,8 +19,8 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
             ' B2" gives 2, and an odd count is truncated by the integer division.
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
             ' Fields are joined in this fixed order with no separators.
-            Dim txxx As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(txxx, 9)
+            Dim strFrame As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrame, 9)
         Else
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
@@ -90,8 +90,8 @@ EndModule:
             frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text = ""
             ' With empty data the length field encodes 0 bytes.
             frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text = i2hhh(Len(Replace(frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text, " ", "")) \ 2, 4)
-            Dim txxx As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(txxx, 8)
+            Dim strFrame As String = frm_X_NUCLEO_CONNECTION.txtFrameRequestPCDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestMicroDevAdd.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestCMD.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestDATALEN.Text & frm_X_NUCLEO_CONNECTION.txtFrameRequestData.Text
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = SerialSendReceiveData(strFrame, 8)
         Else
             frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = ""
             MsgBox("There are no Com Ports detected!")
@@ -159,12 +159,12 @@ EndModule:
         ' Read Binary returns the data byte before the status word, so the SW is the last four hex
         ' digits. A reply of "529000" gives byte "52" and SW "9000".
         If (Mid(strResponse, Len(strResponse) - 4 + 1, 4) = "9000") Then
-            Dim srtReadGPOpinValue As String = Mid(strResponse, 1, 2)
-            addLineLogWithoutNumber("-> OK : SW=9000 - Read GPO byte = 0x" & srtReadGPOpinValue)
+            Dim strGPOconfigByte As String = Mid(strResponse, 1, 2)
+            addLineLogWithoutNumber("-> OK : SW=9000 - Read GPO byte = 0x" & strGPOconfigByte)
 
             ' The first hex digit is the RF setting and the second is the I2C setting. Digits 8 to
             ' F have the top bit set and show "???".
-            Dim strDecoding As String = Mid(srtReadGPOpinValue, 1, 1)
+            Dim strDecoding As String = Mid(strGPOconfigByte, 1, 1)
             Select Case strDecoding
                 Case "0" : txtGPOconfigurationRF.Text = "000 : High impedance"
                 Case "1" : txtGPOconfigurationRF.Text = "001 : Session opened"

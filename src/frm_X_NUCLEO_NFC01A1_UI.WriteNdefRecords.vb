@@ -10,8 +10,8 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
     Private Sub butWriteMultiNdefRecords_Click(sender As System.Object, e As System.EventArgs) Handles butWriteMultiNdefRecords.Click
         On Error GoTo Communication_Error
 
-        Dim dummy As String
-        Dim XX As Long, Nb2Write_L As Long, Offset2Write_L As Long, Count_L As Integer, XX_e As String, Data2Write_L As String, DataToWrite_L As Long
+        Dim strResponse As String
+        Dim XX As Long, Nb2Write_L As Long, Offset2Write_L As Long, Count_L As Integer, headerHex As String, Data2Write_L As String, DataToWrite_L As Long
         Dim DataDWAPDU As String
 
         EnableButtons(False)
@@ -27,26 +27,26 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
         If (glngMNRnumber = 1) Then
             ' Each record is held as a hex string whose first two characters are its header byte,
             ' and records are indexed from 1.
-            XX_e = Mid$(gastrNDEFrecords(1), 1, 2)
-            XX = CLng("&h" + XX_e) And &H3F
+            headerHex = Mid$(gastrNDEFrecords(1), 1, 2)
+            XX = CLng("&h" + headerHex) And &H3F
             ' A lone record is both the first and the last, so both flags are set.
             XX = FLAG_MB Or FLAG_ME Or XX
             Data2Write_L = i2hhh(CLng(XX), 2) & Mid$(gastrNDEFrecords(1), 3, Len(gastrNDEFrecords(1)))
         Else
-            XX_e = Mid$(gastrNDEFrecords(1), 1, 2)
-            XX = CLng("&h" + XX_e) And &H3F
+            headerHex = Mid$(gastrNDEFrecords(1), 1, 2)
+            XX = CLng("&h" + headerHex) And &H3F
             XX = FLAG_MB Or XX
             Data2Write_L = i2hhh(CLng(XX), 2) & Mid$(gastrNDEFrecords(1), 3, Len(gastrNDEFrecords(1)))
             ' When this loop ends, Count_L equals glngMNRnumber, so the lines after it flag the
             ' last record. With two records the body never runs and Count_L is already 2.
             For Count_L = 2 To glngMNRnumber - 1
-                XX_e = Mid$(gastrNDEFrecords(Count_L), 1, 2)
-                XX = CLng("&h" + XX_e) And &H3F
+                headerHex = Mid$(gastrNDEFrecords(Count_L), 1, 2)
+                XX = CLng("&h" + headerHex) And &H3F
                 XX = &H0 Or XX
                 Data2Write_L = Data2Write_L & i2hhh(CLng(XX), 2) & Mid$(gastrNDEFrecords(Count_L), 3, Len(gastrNDEFrecords(Count_L)))
             Next
-            XX_e = Mid$(gastrNDEFrecords(Count_L), 1, 2)
-            XX = CLng("&h" + XX_e) And &H3F
+            headerHex = Mid$(gastrNDEFrecords(Count_L), 1, 2)
+            XX = CLng("&h" + headerHex) And &H3F
             XX = FLAG_ME Or XX
             Data2Write_L = Data2Write_L & i2hhh(CLng(XX), 2) & Mid$(gastrNDEFrecords(Count_L), 3, Len(gastrNDEFrecords(Count_L)))
         End If
@@ -59,54 +59,54 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
         ' The reply to the session command is not checked, and the sequence goes on regardless.
         If (GetKillSession = 1) Then
             addLineLogWithoutNumber("Send Get Session command")
-            dummy = GetSession()
+            strResponse = GetSession()
         Else 'KILL SESSION
             addLineLogWithoutNumber("Send Kill Session command")
-            dummy = KillSession()
+            strResponse = KillSession()
         End If
 
         addLineLogWithoutNumber("Send Select Application command")
-        dummy = SelectAppli()
+        strResponse = SelectAppli()
         ' Only the first four characters, the status word, decide success, and 9000 means the
         ' command completed.
-        If (Mid$(dummy, 1, 4) = "9000") Then
+        If (Mid$(strResponse, 1, 4) = "9000") Then
             addLineLogWithoutNumber("-> OK : SW=9000")
         Else
             ' When strReturnCodeAnalysis gives no text, the raw status word is logged instead.
-            If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+            If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                 GoTo Error_Management
             Else
-                addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
                 GoTo Error_Management
             End If
         End If
 
         addLineLogWithoutNumber("Send Select NDEF File command (" & txtNDEFfileName.Text & ")")
-        dummy = SelectFile(txtNDEFfileName.Text)
-        If (Mid$(dummy, 1, 4) = "9000") Then
+        strResponse = SelectFile(txtNDEFfileName.Text)
+        If (Mid$(strResponse, 1, 4) = "9000") Then
             addLineLogWithoutNumber("-> OK : SW=9000")
         Else
-            If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+            If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                 GoTo Error_Management
             Else
-                addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
                 GoTo Error_Management
             End If
         End If
 
         If (chkPresentI2CPassword.Checked = True) Then
             addLineLogWithoutNumber("Send Verify Password command with I2C password " & txtI2CPasswordValue.Text & ")")
-            dummy = Verify("0003", txtI2CPasswordValue.Text)
-            If (Mid$(dummy, 1, 4) = "9000") Then
+            strResponse = Verify("0003", txtI2CPasswordValue.Text)
+            If (Mid$(strResponse, 1, 4) = "9000") Then
                 addLineLogWithoutNumber("-> OK (SW=9000)")
             Else
-                If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                    addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+                If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                    addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                     GoTo Error_Management
                 Else
-                    addLineLogWithoutNumber("-> HS (SW=" & Mid$(dummy, 1, 4) & ") -- Sequence stopped")
+                    addLineLogWithoutNumber("-> HS (SW=" & Mid$(strResponse, 1, 4) & ") -- Sequence stopped")
                     GoTo Error_Management
                 End If
             End If
@@ -116,15 +116,15 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
         ' reader sees an empty message rather than a half-written one until the final length
         ' write.
         addLineLogWithoutNumber("Send Write Zero Length command")
-        dummy = UpdateBinaryCommand("0000", "0000")
-        If (Mid$(dummy, 1, 4) = "9000") Then
+        strResponse = UpdateBinaryCommand("0000", "0000")
+        If (Mid$(strResponse, 1, 4) = "9000") Then
             addLineLogWithoutNumber("-> OK (SW=9000)")
         Else
-            If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+            If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                 GoTo Error_Management
             Else
-                addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
                 GoTo Error_Management
             End If
         End If
@@ -155,15 +155,15 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
                     XX = DataToWrite_L
                 End If
                 addLineLogWithoutNumber("Send Update binary command (Address=" & i2hhh(Offset2Write_L, 4) & " DATA=" & DataDWAPDU & ")")
-                dummy = UpdateBinaryCommand(i2hhh(Offset2Write_L, 4), DataDWAPDU)
-                If (Mid$(dummy, 1, 4) = "9000") Then
+                strResponse = UpdateBinaryCommand(i2hhh(Offset2Write_L, 4), DataDWAPDU)
+                If (Mid$(strResponse, 1, 4) = "9000") Then
                     addLineLogWithoutNumber("-> OK (SW=9000)")
                 Else
-                    If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                        addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+                    If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                        addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                         GoTo Error_Management
                     Else
-                        addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                        addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
                         GoTo Error_Management
                     End If
                 End If
@@ -175,31 +175,31 @@ Partial Public Class frm_X_NUCLEO_NFC01A1_UI
 
             addLineLogWithoutNumber("Send write Length command")
             ' Written last, so the length only covers the body once every chunk has been accepted.
-            dummy = UpdateBinaryCommand("0000", i2hhh((Nb2Write_L), 4))
-            If (Mid$(dummy, 1, 4) = "9000") Then
+            strResponse = UpdateBinaryCommand("0000", i2hhh((Nb2Write_L), 4))
+            If (Mid$(strResponse, 1, 4) = "9000") Then
                 addLineLogWithoutNumber("-> OK (SW=9000)")
             Else
-                If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                    addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+                If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                    addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                     GoTo Error_Management
                 Else
-                    addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                    addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
                     GoTo Error_Management
                 End If
             End If
         End If
 
         addLineLogWithoutNumber("Send Deselect command")
-        dummy = Deselect()
+        strResponse = Deselect()
         ' Deselect is judged by characters 3-4 of the reply (C2), not by a 9000 status word.
-        If (Mid$(dummy, 3, 2) = "C2") Then
+        If (Mid$(strResponse, 3, 2) = "C2") Then
             addLineLogWithoutNumber("-> Deselect OK (answer = 0xC2)")
         Else
-            If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                addLineLogWithoutNumber("-> HS (" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+            If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                addLineLogWithoutNumber("-> HS (" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                 GoTo Error_Management
             Else
-                addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
                 GoTo Error_Management
             End If
         End If
@@ -210,14 +210,14 @@ Error_Management:
         ' jump is made, so this path cannot loop back.
         addLineLogWithoutNumber("!!! ERROR DETECTED : Process stopped due to error code return")
         addLineLogWithoutNumber("Send Deselect command to close I2C session")
-        dummy = Deselect()
-        If (Mid$(dummy, 3, 2) = "C2") Then
+        strResponse = Deselect()
+        If (Mid$(strResponse, 3, 2) = "C2") Then
             addLineLogWithoutNumber("-> Deselect OK (answer = 0xC2)")
         Else
-            If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                addLineLogWithoutNumber("-> HS (" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+            If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                addLineLogWithoutNumber("-> HS (" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
             Else
-                addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
             End If
         End If
         GoTo Exit_routine
@@ -246,7 +246,7 @@ Exit_routine:
     ''' </summary>
     Private Sub butChangeI2Cpassword_Click_1(sender As System.Object, e As System.EventArgs) Handles butChangeI2Cpassword.Click
         On Error GoTo Communication_Error
-        Dim dummy As String
+        Dim strResponse As String
 
         addLineLogWithoutNumber("")
         addLineLog("---- CHANGE REFERENCE DATA ON I2C PASSWORD SEQUENCE ----")
@@ -255,81 +255,81 @@ Exit_routine:
 
         If (GetKillSession = 1) Then
             addLineLogWithoutNumber("Send Get Session command")
-            dummy = GetSession()
+            strResponse = GetSession()
         Else 'KILL SESSION
             addLineLogWithoutNumber("Send Kill Session command")
-            dummy = KillSession()
+            strResponse = KillSession()
         End If
 
         addLineLogWithoutNumber("Send Select Application command")
-        dummy = SelectAppli()
-        If (Mid$(dummy, 1, 4) = "9000") Then
+        strResponse = SelectAppli()
+        If (Mid$(strResponse, 1, 4) = "9000") Then
             addLineLogWithoutNumber("-> OK : SW=9000")
         Else
-            If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+            If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                 GoTo Error_Management
             Else
-                addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
                 GoTo Error_Management
             End If
         End If
 
 
         addLineLogWithoutNumber("Send Select NDEF File command (" & txtNDEFfileName.Text & ")")
-        dummy = SelectFile(txtNDEFfileName.Text)
-        If (Mid$(dummy, 1, 4) = "9000") Then
+        strResponse = SelectFile(txtNDEFfileName.Text)
+        If (Mid$(strResponse, 1, 4) = "9000") Then
             addLineLogWithoutNumber("-> OK : SW=9000")
         Else
-            If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+            If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                 GoTo Error_Management
             Else
-                addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
                 GoTo Error_Management
             End If
         End If
 
         If (chkPresentI2CPassword.Checked = True) Then
             addLineLogWithoutNumber("Send Verify Password command with I2C password " & txtI2CPasswordValue.Text & ")")
-            dummy = Verify("0003", txtI2CPasswordValue.Text)
-            If (Mid$(dummy, 1, 4) = "9000") Then
+            strResponse = Verify("0003", txtI2CPasswordValue.Text)
+            If (Mid$(strResponse, 1, 4) = "9000") Then
                 addLineLogWithoutNumber("-> OK (SW=9000)")
             Else
-                If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                    addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+                If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                    addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                     GoTo Error_Management
                 Else
-                    addLineLogWithoutNumber("-> HS (SW=" & Mid$(dummy, 1, 4) & ") -- Sequence stopped")
+                    addLineLogWithoutNumber("-> HS (SW=" & Mid$(strResponse, 1, 4) & ") -- Sequence stopped")
                     GoTo Error_Management
                 End If
             End If
         End If
 
         addLineLogWithoutNumber("Send Change Reference Data command with new I2C password " & txtNewI2Cpassword.Text & ")")
-        dummy = ChangeReferenceData("0003", txtNewI2Cpassword.Text)
-        If (Mid$(dummy, 1, 4) = "9000") Then
+        strResponse = ChangeReferenceData("0003", txtNewI2Cpassword.Text)
+        If (Mid$(strResponse, 1, 4) = "9000") Then
             addLineLogWithoutNumber("-> OK : SW=9000")
         Else
-            If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+            If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                addLineLogWithoutNumber("-> HS : SW=" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                 GoTo Error_Management
             Else
-                addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
                 GoTo Error_Management
             End If
         End If
 
         addLineLogWithoutNumber("Send Deselect command")
-        dummy = Deselect()
-        If (Mid$(dummy, 3, 2) = "C2") Then
+        strResponse = Deselect()
+        If (Mid$(strResponse, 3, 2) = "C2") Then
             addLineLogWithoutNumber("-> Deselect OK (answer = 0xC2)")
         Else
-            If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                addLineLogWithoutNumber("-> HS (" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+            If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                addLineLogWithoutNumber("-> HS (" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
                 GoTo Error_Management
             Else
-                addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
                 GoTo Error_Management
             End If
         End If
@@ -338,14 +338,14 @@ Exit_routine:
 Error_Management:
         addLineLogWithoutNumber("!!! ERROR DETECTED : Process stopped due to error code return")
         addLineLogWithoutNumber("Send Deselect command to close I2C session")
-        dummy = Deselect()
-        If (Mid$(dummy, 3, 2) = "C2") Then
+        strResponse = Deselect()
+        If (Mid$(strResponse, 3, 2) = "C2") Then
             addLineLogWithoutNumber("-> Deselect OK (answer = 0xC2)")
         Else
-            If (strReturnCodeAnalysis(Mid$(dummy, 1, 4)) <> "") Then
-                addLineLogWithoutNumber("-> HS (" & strReturnCodeAnalysis(Mid$(dummy, 1, 4)))
+            If (strReturnCodeAnalysis(Mid$(strResponse, 1, 4)) <> "") Then
+                addLineLogWithoutNumber("-> HS (" & strReturnCodeAnalysis(Mid$(strResponse, 1, 4)))
             Else
-                addLineLogWithoutNumber("-> HS : SW=" & Mid$(dummy, 1, 4))
+                addLineLogWithoutNumber("-> HS : SW=" & Mid$(strResponse, 1, 4))
             End If
         End If
         GoTo Exit_routine
