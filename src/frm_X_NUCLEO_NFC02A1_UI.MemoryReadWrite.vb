@@ -173,16 +173,16 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
             End If
 
 
-            Dim tramebuffer As String
-            Dim tramedata As String
+            Dim deviceSelect As String
+            Dim addressHex As String
             Dim response As String
 
-            tramebuffer = "A6"
-            tramedata = i2hhh(lngAddressLow, 4)
+            deviceSelect = "A6"
+            addressHex = i2hhh(lngAddressLow, 4)
             Dim nbbytes = i2hhh(nbbytes4Block, 4)
 
             'Read
-            response = Nucleo_ST25DV_Read(tramebuffer, tramedata, nbbytes)
+            response = Nucleo_ST25DV_Read(deviceSelect, addressHex, nbbytes)
             ' The response starts with two hex characters of status, "00" meaning success,
             ' followed by two hex characters per data byte.
             If (Mid(response, 1, 2) = "00") Then
@@ -250,7 +250,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         Dim lngAddressHighTemp As Long
         Dim lngNbBytesTemp As Long
         Dim lngSteppingTemp As Long
-        Dim sCount As String
+        Dim addressHex As String
         Dim step2fill As Long
 
         Dim ctl As Object
@@ -285,8 +285,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         Dim fullData2Send As String
         Dim nbByte2Write As String
         Dim response As String
-        Dim tramebuffer As String
-        Dim tramedata As String
+        Dim deviceSelect As String
 
         fullData2Send = ""
         If (step2fill >= 0) Then
@@ -347,13 +346,12 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         ' below high. The same data is written at every address.
         Do
             '------------------------------------------------------------
-            tramebuffer = "A6"
+            deviceSelect = "A6"
 
-            sCount = i2hhh(lngAddressLowTemp, 4)
-            Call addLineLogWithoutNumber("Write address= 0x" + sCount)
+            addressHex = i2hhh(lngAddressLowTemp, 4)
+            Call addLineLogWithoutNumber("Write address= 0x" + addressHex)
 
-            tramedata = sCount
-            response = Nucleo_ST25DV_Write(tramebuffer, tramedata, fullData2Send, nbByte2Write)
+            response = Nucleo_ST25DV_Write(deviceSelect, addressHex, fullData2Send, nbByte2Write)
 
             ' A stepping of 0 means consecutive blocks, so the address advances by the block size.
             If lngSteppingTemp <> 0 Then
@@ -409,8 +407,8 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         Dim lngAddressHigh As Long
         Dim lngNbBytes As Long
         Dim response As String
-        Dim tramebuffer As String
-        Dim tramedata As String
+        Dim deviceSelect As String
+        Dim addressHex As String
 
         For Each Control In Controls
             Control.Enabled() = False
@@ -431,11 +429,11 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         lngAddressHigh = &H2007
         lngNbBytes = lngAddressHigh - lngAddressLow + 1
 
-        tramebuffer = "A6"
-        tramedata = i2hhh(lngAddressLow, 4)
+        deviceSelect = "A6"
+        addressHex = i2hhh(lngAddressLow, 4)
         Dim nbbytes = i2hhh(lngNbBytes, 4)
 
-        response = Nucleo_ST25DV_Read(tramebuffer, tramedata, nbbytes)
+        response = Nucleo_ST25DV_Read(deviceSelect, addressHex, nbbytes)
 
         ' Cells are cleared beforehand, so when the read fails they stay empty instead of showing
         ' old values.
@@ -488,18 +486,18 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         gridStaticREGISTERS.Rows(lngAddressLow - &H2002).Cells(2).Value = ""
 
         Dim response As String
-        Dim tramebuffer As String
-        Dim tramedata As String
+        Dim deviceSelect As String
+        Dim addressHex As String
 
         Dim timeSec As Double
 
         countermicro(startcount)
-        tramebuffer = "A6"
+        deviceSelect = "A6"
 
-        tramedata = i2hhh(lngAddressLow, 4)
+        addressHex = i2hhh(lngAddressLow, 4)
         Dim nbbytes = i2hhh(lngNbBytes, 4)
 
-        response = Nucleo_ST25DV_Read(tramebuffer, tramedata, nbbytes)
+        response = Nucleo_ST25DV_Read(deviceSelect, addressHex, nbbytes)
 
         If (Mid(response, 1, 2) = "00") Then
             LogModule.addLineLogWithoutNumber("Read sequence 0k ")
@@ -525,8 +523,8 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         Dim lngAddressHigh As Long
         Dim lngNbBytes As Long
         Dim response As String
-        Dim tramebuffer As String
-        Dim tramedata As String
+        Dim deviceSelect As String
+        Dim addressHex As String
 
         For Each Control In Controls
             Control.Enabled() = False
@@ -563,11 +561,11 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         lngNbBytes = lngAddressHigh - lngAddressLow + 1
         ' System configuration is read with device select "AE". The other areas in this form use
         ' "A6".
-        tramebuffer = "AE"
-        tramedata = i2hhh(lngAddressLow, 4)
+        deviceSelect = "AE"
+        addressHex = i2hhh(lngAddressLow, 4)
         Dim nbbytes = i2hhh(lngNbBytes, 4)
 
-        response = Nucleo_ST25DV_Read(tramebuffer, tramedata, nbbytes)
+        response = Nucleo_ST25DV_Read(deviceSelect, addressHex, nbbytes)
 
         If (Mid(response, 1, 2) = "00") Then
             LogModule.addLineLogWithoutNumber("Read sequence 0k ")

@@ -39,16 +39,16 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         Dim nb As Long = final - begin + 1
 
 
-        Dim mot As String
+        Dim deviceSelect As String
         Dim adr_str As String
         Dim nb_str As String
 
         Dim result As String
 
-        mot = "AE"
+        deviceSelect = "AE"
         adr_str = i2hhh(begin, 4)
         nb_str = i2hhh(nb, 4)
-        result = Nucleo_ST25DV_Read(mot, adr_str, nb_str)
+        result = Nucleo_ST25DV_Read(deviceSelect, adr_str, nb_str)
 
         ' The first two characters are the status. Only "00" leads to parsing; any other value
         ' leaves the cleared cells blank.

@@ -14,7 +14,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
 
         'Initialisation
 
-        '**Hide all Device CMP_MaskedTextBox and enable them**
+        '**Hide all Device MaskedTextBox and enable them**
 
         PWData_0.Visible = False
         PWData_1.Visible = False
