@@ -7,7 +7,7 @@ Module ListViewModule
     Public Sub displayResult(ByVal ListView As ListView)
         'This procedure displays information in the ByteErase ListView for numbers of bytes defined by global_variable.limitbulkdisplay
 
-        Dim count2 As Object = LIMITBULKDISPLAY
+        Dim blocksLeft As Object = LIMITBULKDISPLAY
 
         ' globalbyteamount and firstadress are read only when a new display starts.
         If finishDisplay = True Then
@@ -32,10 +32,10 @@ Module ListViewModule
 
             End If
             indexDisplay = indexDisplay + 1
-            If count2 <= 1 Then
+            If blocksLeft <= 1 Then
                 Exit While
             Else
-                count2 = count2 - 1
+                blocksLeft = blocksLeft - 1
             End If
 
         End While
@@ -49,7 +49,7 @@ Module ListViewModule
     Public Sub displayResults(ByVal ListView As ListView, ByVal ByteNumber As UInteger)
         'This procedure displays information in the "Read" ListView for numbers of bytes defined by global_variable.limitbulkdisplay
 
-        Dim count2 As Object = LIMITBULKDISPLAY
+        Dim blocksLeft As Object = LIMITBULKDISPLAY
 
         If finishDisplay = True Then
             buffDisplay = ByteNumber
@@ -71,10 +71,10 @@ Module ListViewModule
 
             End If
             indexDisplay = indexDisplay + 1
-            If count2 <= 1 Then
+            If blocksLeft <= 1 Then
                 Exit While
             Else
-                count2 = count2 - 1
+                blocksLeft = blocksLeft - 1
             End If
 
         End While
