@@ -210,7 +210,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         ' Keeps two digits after the point without rounding. For example, 1.23789 s is logged as
         ' "1.23 s".
         tabString = timeSec.ToString("0.000000", System.Globalization.CultureInfo.InvariantCulture).Split(".")
-        LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0).ToString + "." + Mid(tabString(1), 1, 2) + " s")
+        LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0) + "." + Mid(tabString(1), 1, 2) + " s")
     End Sub
 
     ''' <summary>
@@ -365,7 +365,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         timeSec = countermicro(stopcount)
         Dim tabString() As String
         tabString = timeSec.ToString("0.000000", System.Globalization.CultureInfo.InvariantCulture).Split(".")
-        LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0).ToString + "." + Mid(tabString(1), 1, 2) + " s")
+        LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0) + "." + Mid(tabString(1), 1, 2) + " s")
 
         For Each ctl In Controls
             ctl.Enabled = True
@@ -453,7 +453,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         timeSec = countermicro(stopcount)
         Dim tabString() As String
         tabString = timeSec.ToString("0.000000", System.Globalization.CultureInfo.InvariantCulture).Split(".")
-        LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0).ToString + "." + Mid(tabString(1), 1, 2) + " s")
+        LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0) + "." + Mid(tabString(1), 1, 2) + " s")
 
         For Each Control In Controls
             Control.Enabled() = True
@@ -509,7 +509,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         timeSec = countermicro(stopcount)
         Dim tabString() As String
         tabString = timeSec.ToString("0.000000", System.Globalization.CultureInfo.InvariantCulture).Split(".")
-        LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0).ToString + "." + Mid(tabString(1), 1, 2) + " s")
+        LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0) + "." + Mid(tabString(1), 1, 2) + " s")
 
         For Each Control In Controls
             Control.Enabled() = True
@@ -597,7 +597,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         timeSec = countermicro(stopcount)
         Dim tabString() As String
         tabString = timeSec.ToString("0.000000", System.Globalization.CultureInfo.InvariantCulture).Split(".")
-        LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0).ToString + "." + Mid(tabString(1), 1, 2) + " s")
+        LogModule.addLineLogWithoutNumber("Complete time of reading : " + tabString(0) + "." + Mid(tabString(1), 1, 2) + " s")
 
         For Each Control In Controls
             Control.Enabled() = True

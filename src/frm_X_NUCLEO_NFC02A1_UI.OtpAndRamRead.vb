@@ -80,7 +80,7 @@ Partial Public Class frm_X_NUCLEO_NFC02A1_UI
         Dim decimals As String = ""
         If split.Length > 1 Then decimals = Mid(split(1), 1, 2)
 
-        addLineLogWithoutNumber("Complete time of reading : " + split(0).ToString + "." + decimals + " s")
+        addLineLogWithoutNumber("Complete time of reading : " + split(0) + "." + decimals + " s")
 
         For Each ctrl As Control In Me.Controls
             ctrl.Enabled = True

@@ -179,12 +179,11 @@ Partial Public Class frm_X_NUCLEO_NFC04A1_UI
                 If rdbVcardConfigByFile.Checked = True Then                  ' Vcard Customisation by file selection
                     Dim strTextMessage1 As String = page_count & " bytes / " & page_count * 8 & " bits"
                     strNDEFmessageMsg = "VCARD record added"
-                    Dim vcard As String = strVcardSavingVariable
                     Dim strdebug As String = ""
                     For page_counter As Long = 0 To page_count - 1
                     Next page_counter
 
-                    strNDEFrecord = NDEFMessageFormating_MAIN_CUSTOM_Vcard_FromFile(vcard)
+                    strNDEFrecord = NDEFMessageFormating_MAIN_CUSTOM_Vcard_FromFile(strVcardSavingVariable)
 
                 ElseIf rdbVcardConfigByField.Checked = True Then
                     strNDEFmessageMsg = "VCARD record added"

@@ -190,19 +190,19 @@ Module mod_SerialCom
         If intBufferSizeResponse >= 5 Then
 
             'Convert in string the values of abytRespons, in order to display them on the good window
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseMicroDevAdd.Text = i2hhh(abytResponseWithoutByteStuffing(0), 2).ToString
-            frm_X_NUCLEO_CONNECTION.txtFrameResponsePCDevAdd.Text = i2hhh(abytResponseWithoutByteStuffing(1), 2).ToString
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseStatus.Text = i2hhh(abytResponseWithoutByteStuffing(2), 2).ToString
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseDATALEN.Text = i2hhh(abytResponseWithoutByteStuffing(3), 2).ToString & i2hhh(abytResponseWithoutByteStuffing(4), 2).ToString
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseMicroDevAdd.Text = i2hhh(abytResponseWithoutByteStuffing(0), 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponsePCDevAdd.Text = i2hhh(abytResponseWithoutByteStuffing(1), 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseStatus.Text = i2hhh(abytResponseWithoutByteStuffing(2), 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseDATALEN.Text = i2hhh(abytResponseWithoutByteStuffing(3), 2) & i2hhh(abytResponseWithoutByteStuffing(4), 2)
             If intBufferSizeResponse > 5 Then
                 ' The data bytes are those between the 5 header bytes and the checksum/EOF pair.
                 For i = 5 To intBufferSizeResponse - 2
-                    frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text & i2hhh(abytResponseWithoutByteStuffing(i), 2).ToString & " "
+                    frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text = frm_X_NUCLEO_CONNECTION.txtFrameResponseData.Text & i2hhh(abytResponseWithoutByteStuffing(i), 2) & " "
 
                 Next i
             End If
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseChecksum.Text = i2hhh(abytResponseWithoutByteStuffing(intBufferSizeResponse - 1), 2).ToString
-            frm_X_NUCLEO_CONNECTION.txtFrameResponseEOF.Text = i2hhh(abytResponseWithoutByteStuffing(intBufferSizeResponse), 2).ToString
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseChecksum.Text = i2hhh(abytResponseWithoutByteStuffing(intBufferSizeResponse - 1), 2)
+            frm_X_NUCLEO_CONNECTION.txtFrameResponseEOF.Text = i2hhh(abytResponseWithoutByteStuffing(intBufferSizeResponse), 2)
         End If
 
 
