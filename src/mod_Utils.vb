@@ -92,11 +92,9 @@ Module mod_Utils
     ''' The character of a key code for the hex key filters: a keypad digit gives the same digit
     ''' as the main row.
     ''' </summary>
-    Public Function HexKeyChar(ByVal k As System.Windows.Forms.Keys) As Char
-        If k >= System.Windows.Forms.Keys.NumPad0 AndAlso k <= System.Windows.Forms.Keys.NumPad9 Then
-            Return Chr(CInt(k) - CInt(System.Windows.Forms.Keys.NumPad0) + CInt(System.Windows.Forms.Keys.D0))
-        End If
-        Return Chr(CInt(k))
+    Public Function HexKeyChar(ByVal k As Keys) As Char
+        If k >= Keys.NumPad0 AndAlso k <= Keys.NumPad9 Then Return Chr(k - Keys.NumPad0 + Keys.D0)
+        Return Chr(k)
     End Function
     ''' <summary>
     ''' fill sub-starts of byte=0 with respect to digit
