@@ -979,7 +979,7 @@ Module mod_NDEF_format
                                 strReturnedString = strReturnedString & "type:MIME:" & strCompareRecordType & vbCrLf & vbCrLf
                                 strReturnedString = strReturnedString & strCompareRecordType & vbCrLf
 
-                                For i = 0 To lngPayloadLenght
+                                For i = 0 To lngPayloadLenght - 1
                                     intIndex = intIndex + 1
                                     lngIDlength = lngIDlength - 1
                                     strReturnedString = strReturnedString & Chr("&h" & intHEX_CodedMessage(intIndex))
@@ -992,7 +992,7 @@ Module mod_NDEF_format
                                     strReturnedString = strReturnedString & "type:MIME:" & strCompareRecordType & vbCrLf & vbCrLf
                                     strReturnedString = strReturnedString & strCompareRecordType & vbCrLf
 
-                                    For i = 0 To lngPayloadLenght
+                                    For i = 0 To lngPayloadLenght - 1
                                         intIndex = intIndex + 1
                                         lngIDlength = lngIDlength - 1
                                         strReturnedString = strReturnedString & Chr("&h" & intHEX_CodedMessage(intIndex))
@@ -1004,7 +1004,7 @@ Module mod_NDEF_format
                                         strReturnedString = strReturnedString & "type:MIME:" & strCompareRecordType & vbCrLf & vbCrLf
                                         strReturnedString = strReturnedString & strCompareRecordType & vbCrLf
 
-                                        For i = 0 To lngPayloadLenght
+                                        For i = 0 To lngPayloadLenght - 1
                                             intIndex = intIndex + 1
                                             lngIDlength = lngIDlength - 1
                                             strReturnedString = strReturnedString & Chr("&h" & intHEX_CodedMessage(intIndex))
@@ -1016,7 +1016,7 @@ Module mod_NDEF_format
                                             strReturnedString = strReturnedString & "type:MIME:" & strCompareRecordType & vbCrLf & vbCrLf
                                             strReturnedString = strReturnedString & strCompareRecordType & vbCrLf
 
-                                            For i = 0 To lngPayloadLenght
+                                            For i = 0 To lngPayloadLenght - 1
                                                 intIndex = intIndex + 1
                                                 lngIDlength = lngIDlength - 1
                                                 strReturnedString = strReturnedString & Chr("&h" & intHEX_CodedMessage(intIndex))
@@ -1028,7 +1028,7 @@ Module mod_NDEF_format
                                                 strReturnedString = strReturnedString & "type:MIME:" & strCompareRecordType & vbCrLf & vbCrLf
                                                 strReturnedString = strReturnedString & strCompareRecordType & vbCrLf
 
-                                                For i = 0 To lngPayloadLenght
+                                                For i = 0 To lngPayloadLenght - 1
                                                     intIndex = intIndex + 1
                                                     lngIDlength = lngIDlength - 1
                                                     strReturnedString = strReturnedString & Chr("&h" & intHEX_CodedMessage(intIndex))
@@ -1040,7 +1040,7 @@ Module mod_NDEF_format
                                                 strReturnedString = strReturnedString & "type:MIME:" & strCompareRecordType & vbCrLf & vbCrLf
                                                 strReturnedString = strReturnedString & strCompareRecordType & vbCrLf
 
-                                                For i = 0 To lngPayloadLenght + 25
+                                                For i = 0 To lngPayloadLenght - 1
                                                     intIndex = intIndex + 1
                                                     lngIDlength = lngIDlength - 1
                                                     strReturnedString = strReturnedString & Chr("&h" & intHEX_CodedMessage(intIndex))
@@ -1107,9 +1107,9 @@ Module mod_NDEF_format
                     Next
                     strTypeField = strTypeField & vbCrLf
 
-                    strReturnedString = strTNFtype & strTypeField & vbCrLf
+                    strReturnedString = strReturnedString & strTNFtype & strTypeField & vbCrLf
 
-                    For i = 0 To lngPayloadLenght - 2
+                    For i = 0 To lngPayloadLenght - 1
                         intIndex = intIndex + 1
                         lngIDlength = lngIDlength - 1
                         strReturnedString = strReturnedString & Chr("&h" & intHEX_CodedMessage(intIndex))
@@ -2466,11 +2466,12 @@ err_strDecodeNdefMessage:
             strPayloadFieldAct = strNDEF_RecordFormatedTEXT & strPayloadFieldAct
             ' calcul des flags pour TEXT
             strPayloadType_TEXT = 1
-            ' The Text record gets ME. It also gets MB when no URI record comes before it.
+            ' The Text record gets ME when no act bytes follow it. It also gets MB when no URI
+            ' record comes before it.
             If (boRecord_URI_Present = True) Then
-                strPayloadType_TEXT = strPayloadType_TEXT Or (FLAG_ME)
+                strPayloadType_TEXT = strPayloadType_TEXT Or If(Len(strActRecord) = 0, FLAG_ME, 0)
             Else
-                strPayloadType_TEXT = strPayloadType_TEXT Or (FLAG_ME Or FLAG_MB)	' "FIRST AND LAST record" to set FLAG_MB with FLAG_ME
+                strPayloadType_TEXT = strPayloadType_TEXT Or FLAG_MB Or If(Len(strActRecord) = 0, FLAG_ME, 0)	' "FIRST record", and FLAG_ME with FLAG_MB when it is also the LAST
             End If
 
             ' strPayloadLenght still holds the Text record's length field here. It is reused for
@@ -2488,13 +2489,13 @@ err_strDecodeNdefMessage:
 
         If (boRecord_URI_Present = True) Then
             ' Text was prepended first and the URI now goes in front of it, giving URI, Text, act.
-            ' The URI takes MB, and also ME when it stands alone.
+            ' The URI takes MB, and also ME when no Text record or act bytes follow it.
             strPayloadFieldAct = strNDEF_RecordFormatedURI & strPayloadFieldAct
             strPayloadType_URI = 1
             If (boRecord_TEXT_Present = True) Then
                 strPayloadType_URI = strPayloadType_URI Or (FLAG_MB)
             Else
-                strPayloadType_URI = strPayloadType_URI Or (FLAG_ME Or FLAG_MB)
+                strPayloadType_URI = strPayloadType_URI Or FLAG_MB Or If(Len(strActRecord) = 0, FLAG_ME, 0)
             End If
             If (Len(strPayloadLenghtURI_out) = 2) Then
                 strPayloadType_URI = strPayloadType_URI Or (FLAG_SR)
@@ -2740,14 +2741,15 @@ err_strDecodeNdefMessage:
             strPayloadFieldAct = strNDEF_RecordFormatedURI & strPayloadFieldAct
             ' calcul des flags pour URI
             strPayloadType_URI = 1
-            ' The URI gets ME when Text comes before it and no act follows. It gets neither MB nor
-            ' ME when act bytes follow, and both when it stands alone.
+            ' The URI gets ME when Text comes before it and no act follows. When act bytes follow
+            ' it gets no ME, and MB only when no Text comes before it. It gets both when it stands
+            ' alone.
             If (boRecord_TEXT_Present = True And Len(strActRecord) = 0) Then
                 'si Uri + Text et pas d'act
                 strPayloadType_URI = strPayloadType_URI Or (FLAG_ME)
             Else
                 If (Len(strActRecord) > 0) Then
-                    strPayloadType_URI = strPayloadType_URI Or (0)
+                    strPayloadType_URI = strPayloadType_URI Or If(boRecord_TEXT_Present, 0, FLAG_MB)
                 Else
                     strPayloadType_URI = strPayloadType_URI Or (FLAG_ME Or FLAG_MB)	' "FIRST AND LAST record" to set FLAG_MB with FLAG_ME
                 End If
@@ -2767,12 +2769,12 @@ err_strDecodeNdefMessage:
             strPayloadFieldAct = strNDEF_RecordFormatedTEXT & strPayloadFieldAct
             ' calcul des flags pour TEXT
             strPayloadType_TEXT = 1
-            ' Text is prepended last, so it comes first and takes MB. When it stands alone it
+            ' Text is prepended last, so it comes first and takes MB. When nothing follows it, it
             ' takes MB and ME.
             If (boRecord_URI_Present = True) Then
                 strPayloadType_TEXT = strPayloadType_TEXT Or (FLAG_MB)
             Else
-                strPayloadType_TEXT = strPayloadType_TEXT Or (FLAG_ME Or FLAG_MB)	' "FIRST AND LAST record" to set FLAG_MB with FLAG_ME
+                strPayloadType_TEXT = strPayloadType_TEXT Or FLAG_MB Or If(Len(strActRecord) = 0, FLAG_ME, 0)	' "FIRST record", and FLAG_ME with FLAG_MB when it is also the LAST
             End If
 
             ' strPayloadLenght still holds the Text record's length field here. It is reused for

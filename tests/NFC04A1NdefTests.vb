@@ -132,6 +132,12 @@ Public Class NFC04A1NdefTests
                    Assert.Equal("D102175370" & "91010755017374" & "2E636F6D" & "5101085402656E48656C6C6F", gastrNDEFrecords(1))
                    Assert.Contains("SMART POSTER record : " & vbCrLf & vbCrLf & "NDEF RECORD  " & vbCrLf & "record type : RTD_URI " & vbCrLf & " http://www.st.com" & vbCrLf & vbCrLf & "NDEF RECORD  " & vbCrLf & "record type : TEXT" & vbCrLf & "Hello", win.rtfMultiNdefRecords.Text)
                End Sub)
+        ' With act bytes after them, the nested records before the act take no ME, and the first one takes MB.
+        Dim act = "510301" & HexOf("act") & "00"
+        Assert.Equal("D102175370" & "91010355007A3A" & "1101055402656E4869" & act, NDEFMessageFormating_MAIN_SmartPoster("Hi", "z:", act))
+        Assert.Equal("D1020E5370" & "91010355007A3A" & act, NDEFMessageFormating_MAIN_SmartPoster("", "z:", act))
+        Assert.Equal("D1020E5370" & "91010355007A3A" & act, NDEFMessageFormating_MAIN_SmartPoster_SONY("", "z:", act))
+        Assert.Equal("D102105370" & "91010554026A614869" & act, NDEFMessageFormating_MAIN_SmartPoster_SONY("Hi", "", act))
     End Sub
 
     <Fact>
@@ -335,5 +341,11 @@ Public Class NFC04A1NdefTests
         Assert.DoesNotContain("XX", shown)
         Assert.Equal(3, (shown.Length - shown.Replace("NDEF RECORD", "").Length) \ 11)
         Assert.EndsWith("record type : TEXT" & vbCrLf & "Hel", strDecodeNdefMessageMAIN_MultiRecords("D1010A5402656E48656C"))
+        ' The single-message decoder keeps earlier records' text and reads an external record whole.
+        Dim external = "1408" & "03" & HexOf("st.com:x") & HexOf("ext")
+        Assert.Equal("Hi" & "TNF EXTERNAL TYPE" & vbCrLf & vbCrLf & "record type : st.com:x" & vbCrLf & vbCrLf & "ext" & "Yo", strDecodeNdefMessageMAIN("9101055402656E4869" & external & "5101055402656E596F" & "FE"))
+        For Each type In {"text/plain", "x/y"}
+            Assert.EndsWith(type & vbCrLf & "plain", strDecodeNdefMessageMAIN("D2" & type.Length.ToString("X2") & "05" & HexOf(type) & HexOf("plain") & "FE"))
+        Next
     End Sub
 End Class
